@@ -1,0 +1,4 @@
+Partial Class FrmEvominiSer
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FrmEvominiX
+    Inherits System.Windows.Forms.Form
+
+End Class

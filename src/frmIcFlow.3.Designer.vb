@@ -1,0 +1,4 @@
+Partial Class frmIcFlow
+    Inherits System.Windows.Forms.Form
+
+End Class
