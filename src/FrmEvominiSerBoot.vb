@@ -698,7 +698,7 @@ Fine: ' per chiudere la procedura di aggironamento FW
             ' straight to the PWR route. Cancel keeps the file but skips the button setup and only
             ' saves the path.
             If FrmEvominiSer.GrbEvmserpccom.Visible Then
-                Dim Rispmsgbox As System.MsgBoxResult
+                Dim Rispmsgbox As MsgBoxResult
                 Rispmsgbox = (MsgBox(PublicVar.MexAccessoMnuFw, MsgBoxStyle.YesNoCancel, PublicVar.MsgboxTitle))
                 If Rispmsgbox = MsgBoxResult.Yes Then
                     ' aggiornamento da PC com lettura prima dell'aggironamento FW
@@ -893,7 +893,7 @@ load_error:
         Dim rit As String
         Btnbootonly.Enabled = False
 
-        Dim Rspmsgbox As System.MsgBoxResult
+        Dim Rspmsgbox As MsgBoxResult
         Rspmsgbox = (MsgBox(PublicVar.MexAggdaBOOT_1, MsgBoxStyle.YesNo, PublicVar.MsgboxTitle))
         If Rspmsgbox = MsgBoxResult.No Then
             Btnbootonly.Enabled = True

@@ -1,0 +1,15 @@
+#!/bin/bash
+# Builds and runs the tests (xunit under mono, under Xvfb where there is no display).
+set -e
+cd "$(dirname "$0")/.."
+bash scripts/setup.sh
+export MONO_IOMAP=all
+runner=$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
+cd tests/Platform.Tests/bin/Debug/net48
+if [ -z "$DISPLAY" ]; then x="xvfb-run -a"; else x=""; fi
+set +e
+$x mono "$runner" Platform.Tests.dll -noappdomain | tee /tmp/xunit.out
+rc=${PIPESTATUS[0]}
+awk '/Total:/ { for (i = 1; i <= NF; i++) { if ($i == "Total:") t = $(i+1); if ($i == "Failed:") f = $(i+1); if ($i == "Errors:") e = $(i+1) } }
+     END { t += 0; f += 0; e += 0; printf "%d passed, %d failed\n", t - f - e, f + e }' /tmp/xunit.out
+exit $rc
