@@ -12,3 +12,6 @@ if [ -n "$need" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
 dotnet build -nologo -v q tests/Platform.Tests/Platform.Tests.vbproj
+dotnet build -nologo -v q stubs/Device/Device.vbproj
+mkdir -p stubs/bin
+gcc -shared -fPIC -O2 -o stubs/bin/ptyserial.so stubs/ptyserial.c -ldl

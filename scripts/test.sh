@@ -3,7 +3,7 @@
 set -e
 cd "$(dirname "$0")/.."
 bash scripts/setup.sh
-export MONO_IOMAP=all
+export MONO_IOMAP=all LD_PRELOAD=$PWD/stubs/bin/ptyserial.so
 runner=$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 cd tests/Platform.Tests/bin/Debug/net48
 if [ -z "$DISPLAY" ]; then x="xvfb-run -a"; else x=""; fi

@@ -19,6 +19,7 @@ Partial Class FrmSelini
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.LblSelini = New System.Windows.Forms.Label()
+        Me.BtnEvoWL = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'LblSelini
@@ -29,6 +30,15 @@ Partial Class FrmSelini
         Me.LblSelini.Name = "LblSelini"
         Me.LblSelini.Text = "Selezionare il dispositivo"
         '
+        'BtnEvoWL
+        '
+        Me.BtnEvoWL.Location = New System.Drawing.Point(40, 80)
+        Me.BtnEvoWL.Name = "BtnEvoWL"
+        Me.BtnEvoWL.Size = New System.Drawing.Size(160, 60)
+        Me.BtnEvoWL.TabIndex = 3
+        Me.BtnEvoWL.Text = "EvoWL"
+        Me.BtnEvoWL.UseVisualStyleBackColor = True
+        '
         'FrmSelini
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -36,6 +46,7 @@ Partial Class FrmSelini
         Me.ClientSize = New System.Drawing.Size(600, 400)
         Me.ControlBox = False
         Me.Controls.Add(Me.LblSelini)
+        Me.Controls.Add(Me.BtnEvoWL)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "FrmSelini"
         Me.Text = "Selezione iniziale"
@@ -46,4 +57,5 @@ Partial Class FrmSelini
     End Sub
 
     Friend WithEvents LblSelini As System.Windows.Forms.Label
+    Friend WithEvents BtnEvoWL As System.Windows.Forms.Button
 End Class

@@ -7,4 +7,8 @@ Public Class FrmSelini
         Me.Hide()
     End Sub
 
+    Private Sub BtnEvoWL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEvoWL.Click
+        ApriDispositivo(frmEvoWL)
+    End Sub
+
 End Class
