@@ -1,5 +1,6 @@
 #!/bin/bash
-# Installs what the build, the tests and the start need (Debian's packages) and builds.
+# Installs what the build, the tests and the start need (Debian's packages) and builds the
+# program, the device stand-in and the pty shim.
 set -e
 cd "$(dirname "$0")/.."
 need=""
@@ -11,7 +12,7 @@ if [ -n "$need" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
-dotnet build -nologo -v q tests/Platform.Tests/Platform.Tests.vbproj
+dotnet build -nologo -v q src/Platform.vbproj
 dotnet build -nologo -v q stubs/Device/Device.vbproj
 mkdir -p stubs/bin
 gcc -shared -fPIC -O2 -o stubs/bin/ptyserial.so stubs/ptyserial.c -ldl

@@ -3,6 +3,7 @@
 set -e
 cd "$(dirname "$0")/.."
 bash scripts/setup.sh
+dotnet build -nologo -v q tests/Platform.Tests/Platform.Tests.vbproj
 export MONO_IOMAP=all LD_PRELOAD=$PWD/stubs/bin/ptyserial.so
 runner=$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 cd tests/Platform.Tests/bin/Debug/net48
