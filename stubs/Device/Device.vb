@@ -10,6 +10,8 @@
 '   holding 0 1        holding register 0 holds 1 (numbers decimal, or hex as 0x1A)
 '   input 100 250      input register 100 holds 250
 '   coil 1 0           coil 1 is off
+'   device icflow      the device's own protocol (default modbus); its own lines (any other
+'                      key and value) are kept in Settings for that protocol's file
 Imports System.IO
 Imports System.Collections.Concurrent
 
@@ -19,6 +21,8 @@ Module Device
     Public ReadOnly Holding As New Dictionary(Of Integer, Integer)
     Public ReadOnly Inputs As New Dictionary(Of Integer, Integer)
     Public ReadOnly Coils As New Dictionary(Of Integer, Boolean)
+    Public Kind As String = "modbus"
+    Public ReadOnly Settings As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Function Main(ByVal args() As String) As Integer
         If args.Length < 2 Then
@@ -53,7 +57,7 @@ Module Device
                 Do While received.TryTake(b, 30)
                     frame.Add(b)
                 Loop
-                Dim reply() As Byte = Answer(frame.ToArray())
+                Dim reply() As Byte = Respond(frame.ToArray())
                 If reply IsNot Nothing Then
                     line.Write(reply, 0, reply.Length)
                     line.Flush()
@@ -71,6 +75,8 @@ Module Device
                 Case "holding" : Holding(Number(words(1))) = Number(words(2)) And &HFFFF
                 Case "input" : Inputs(Number(words(1))) = Number(words(2)) And &HFFFF
                 Case "coil" : Coils(Number(words(1))) = Number(words(2)) <> 0
+                Case "device" : Kind = words(1).ToLowerInvariant()
+                Case Else : Settings(words(0)) = String.Join(" ", words.Skip(1))
             End Select
         Next
     End Sub
@@ -96,6 +102,13 @@ Module Device
         body.Add(CByte(value And &HFF))
         body.Add(CByte(value >> 8))
         Return body.ToArray()
+    End Function
+
+    ''' <summary>The reply of the device kind the data file names.</summary>
+    Function Respond(ByVal req() As Byte) As Byte()
+        Select Case Kind
+            Case Else : Return Answer(req)
+        End Select
     End Function
 
     ''' <summary>The reply to one request frame, or Nothing where a slave stays silent.</summary>
