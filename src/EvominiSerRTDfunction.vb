@@ -822,14 +822,14 @@ leggoskip:
                                     ' The value is rounded to 0.1 °C before conversion, so
                                     ' Fahrenheit and Kelvin are derived from the rounded Celsius
                                     ' value.
-                                    FrmEvominiSer.Lblonlinedwpoint.Text = Format((Math.Round(outrw / 10, 1)), "0.0")
+                                    FrmEvominiSer.LblOnlineTemp.Text = Format((Math.Round(outrw / 10, 1)), "0.0")
                                 ElseIf Gradi = CheckGradi.Fahrenheit Then
-                                    FrmEvominiSer.Lblonlinedwpoint.Text = Format(((Math.Round(outrw / 10, 1)) * 1.8 + 32), "0.0")
+                                    FrmEvominiSer.LblOnlineTemp.Text = Format(((Math.Round(outrw / 10, 1)) * 1.8 + 32), "0.0")
                                 ElseIf Gradi = CheckGradi.Kelvin Then
-                                    FrmEvominiSer.Lblonlinedwpoint.Text = Format(((Math.Round(outrw / 10, 1)) + 273.15), "0.0")
+                                    FrmEvominiSer.LblOnlineTemp.Text = Format(((Math.Round(outrw / 10, 1)) + 273.15), "0.0")
                                 End If
 
-                                FrmEvominiSer.Lblonlinedwpoint.Refresh()
+                                FrmEvominiSer.LblOnlineTemp.Refresh()
                             End If
                         Case 11
                             If messaggio((i + 2)) * 256 + messaggio(i + 3) > 32768 Then

@@ -579,7 +579,7 @@ trovato:
 
     End Sub
 
-    Private Sub Resetpicchi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Resetpicchi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Resetpicchi.Click
         Dim result As MsgBoxResult = MsgBox(Mexmsgboxconfermapicchi, MsgBoxStyle.YesNo, MsgboxTitle)
         If result = vbNo Then Exit Sub
         ' The form stays disabled during the write; both outcome branches re-enable it.

@@ -11,4 +11,22 @@ Public Class FrmSelini
         ApriDispositivo(frmEvoWL)
     End Sub
 
+    'EvominiSer: parametri PC di default, unità e lingua salvate, pagine del dispositivo nascoste fino alla lettura
+    Private Sub BtnEvominiSer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEvominiSer.Click
+        ' Mono: a maximized MDI child that sizes itself to its content resizes without end
+        FrmEvominiSer.AutoSize = False
+        saltaComini = False
+        FrmEvominiSer.Cmbunit.SelectedIndex = Gradi
+        FrmEvominiSer.CmbLingua.SelectedIndex = Lingua
+        FrmEvominiSer.CmbIndMbpc.SelectedIndex = 0
+        FrmEvominiSer.Cmbbrpc.SelectedIndex = 0
+        FrmEvominiSer.Cmbparitambpc.SelectedIndex = 0
+        FrmEvominiSer.CmbnrBitstoppc.SelectedIndex = 0
+        For Each pagina As String In {"TabPageInfo", "TabPageOnline", "TabPageSensRTD", "TabPageErrRTD"}
+            HideTabPage(FrmEvominiSer.TabControl_EvominiXser, pagina, -1)
+        Next
+        GestioneCOM()
+        ApriDispositivo(FrmEvominiSer)
+    End Sub
+
 End Class

@@ -152,6 +152,18 @@ Namespace My
                 Me("paritybootvar") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://products.example/")> _
+        Public Property URLServizioFW() As String
+            Get
+                Return CType(Me("URLServizioFW"), String)
+            End Get
+            Set
+                Me("URLServizioFW") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -22,6 +22,7 @@ Module Device
     Public ReadOnly Inputs As New Dictionary(Of Integer, Integer)
     Public ReadOnly Coils As New Dictionary(Of Integer, Boolean)
     Public Kind As String = "modbus"
+    Public InputsFromHolding As Boolean = False
     Public ReadOnly Settings As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
     Function Main(ByVal args() As String) As Integer
@@ -107,6 +108,7 @@ Module Device
     ''' <summary>The reply of the device kind the data file names.</summary>
     Function Respond(ByVal req() As Byte) As Byte()
         Select Case Kind
+            Case "evominiser" : Return EvominiSer.Answer(req)
             Case Else : Return Answer(req)
         End Select
     End Function
@@ -132,7 +134,12 @@ Module Device
                 body.Add(CByte(bits.Length))
                 body.AddRange(bits)
             Case 3, 4
-                Dim map = If(fc = 3, Holding, Inputs)
+                Dim map As New Dictionary(Of Integer, Integer)(If(fc = 3, Holding, Inputs))
+                If fc = 4 And InputsFromHolding Then
+                    For Each r In Holding.Keys.Where(Function(k) Not map.ContainsKey(k))
+                        map(r) = Holding(r)
+                    Next
+                End If
                 If value < 1 OrElse value > 125 Then Return Exception(fc, 3)
                 If Not Enumerable.Range(start, value).All(Function(r) map.ContainsKey(r)) Then Return Exception(fc, 2)
                 body.Add(CByte(value * 2))
