@@ -6,7 +6,7 @@ Imports System.IO.Ports
 Partial Public Class FrmEvominiX
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmEvominiX_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmEvominiX_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FrmPrincipale.lblsetcom.Text = Comport
         Me.Text = "M12TX"
         If Newproject Then

@@ -13,7 +13,7 @@ Public Class FrmPrincipale
         Lingua = My.Settings.Lingua_Set
         Gradi = My.Settings.Gradi_Set
         Comport = My.Settings.ComPort_Set
-        Spcom.PortName = Comport
+        If Comport <> "" Then Spcom.PortName = Comport
         lblsetcom.Text = Comport
 
         saltaCom = True

@@ -20,6 +20,8 @@ Partial Class FrmSelini
     Private Sub InitializeComponent()
         Me.LblSelini = New System.Windows.Forms.Label()
         Me.BtnEvoWL = New System.Windows.Forms.Button()
+        Me.BtnM12TXLeggi = New System.Windows.Forms.Button()
+        Me.BtnM12TXNuovo = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'LblSelini
@@ -39,6 +41,24 @@ Partial Class FrmSelini
         Me.BtnEvoWL.Text = "EvoWL"
         Me.BtnEvoWL.UseVisualStyleBackColor = True
         '
+        'BtnM12TXLeggi
+        '
+        Me.BtnM12TXLeggi.Location = New System.Drawing.Point(220, 80)
+        Me.BtnM12TXLeggi.Name = "BtnM12TXLeggi"
+        Me.BtnM12TXLeggi.Size = New System.Drawing.Size(160, 60)
+        Me.BtnM12TXLeggi.TabIndex = 4
+        Me.BtnM12TXLeggi.Text = "M12TX - Leggi"
+        Me.BtnM12TXLeggi.UseVisualStyleBackColor = True
+        '
+        'BtnM12TXNuovo
+        '
+        Me.BtnM12TXNuovo.Location = New System.Drawing.Point(400, 80)
+        Me.BtnM12TXNuovo.Name = "BtnM12TXNuovo"
+        Me.BtnM12TXNuovo.Size = New System.Drawing.Size(160, 60)
+        Me.BtnM12TXNuovo.TabIndex = 5
+        Me.BtnM12TXNuovo.Text = "M12TX - Nuovo progetto"
+        Me.BtnM12TXNuovo.UseVisualStyleBackColor = True
+        '
         'FrmSelini
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -47,6 +67,8 @@ Partial Class FrmSelini
         Me.ControlBox = False
         Me.Controls.Add(Me.LblSelini)
         Me.Controls.Add(Me.BtnEvoWL)
+        Me.Controls.Add(Me.BtnM12TXLeggi)
+        Me.Controls.Add(Me.BtnM12TXNuovo)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "FrmSelini"
         Me.Text = "Selezione iniziale"
@@ -58,4 +80,6 @@ Partial Class FrmSelini
 
     Friend WithEvents LblSelini As System.Windows.Forms.Label
     Friend WithEvents BtnEvoWL As System.Windows.Forms.Button
+    Friend WithEvents BtnM12TXLeggi As System.Windows.Forms.Button
+    Friend WithEvents BtnM12TXNuovo As System.Windows.Forms.Button
 End Class

@@ -107,6 +107,7 @@ Module Device
     ''' <summary>The reply of the device kind the data file names.</summary>
     Function Respond(ByVal req() As Byte) As Byte()
         Select Case Kind
+            Case "m12tx" : Return M12TX.Respond(req)
             Case Else : Return Answer(req)
         End Select
     End Function
