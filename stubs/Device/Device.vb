@@ -109,6 +109,7 @@ Module Device
     Function Respond(ByVal req() As Byte) As Byte()
         Select Case Kind
             Case "evominiser" : Return EvominiSer.Answer(req)
+            Case "m12tx" : Return M12TX.Respond(req)
             Case Else : Return Answer(req)
         End Select
     End Function

@@ -11,10 +11,6 @@ Public Class EvominiSerTests
         Return File.ReadAllLines(Path.Combine(dir, "stubs/Device", nome))
     End Function
 
-    Private Shared Sub Clic(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>FrmSelini's EvominiSer button on the line's port, as a user starts it.</summary>
     Private Shared Function Apri(ByVal line As DeviceLine) As FrmEvominiSer
         Platform.My.MyProject.Forms.FrmPrincipale.Show()
@@ -30,11 +26,10 @@ Public Class EvominiSerTests
 
     <Fact>
     Public Sub ReadFillsTheFormFromATemperatureAndHumidityDevice()
-        Using line As New DeviceLine, boxes As New MsgBoxes
+        Using line As New DeviceLine
             line.Start(Dati("evominiser-rh.txt"))
             Dim frm = Apri(line)
-            Clic(frm.BtnLeggi_evmser)
-            Assert.Equal({"Lettura OK"}, boxes.Testi)
+            Assert.Equal({"Lettura OK"}, Rispondi(Sub() Clic(frm.BtnLeggi_evmser)))
             Assert.Equal("TRH1", frm.TxtnomeevmXser.Text)
             Assert.Equal("2.02", frm.TxtvSWevmXser.Text)
             Assert.Equal("54321", frm.TxtSNevmXser.Text)
