@@ -99,8 +99,9 @@ Module EvominiSerFunction
             .Txtcompatibilitaevmser.Visible = rh
             .BtnCompatibility.BackColor = If(EvmSercompatibility = 1, Color.LimeGreen, Color.LightGray)
             .Txtcompatibilitaevmser.Text = If(EvmSercompatibility = 1, "ON", "OFF")
+            .LblComp.Text = If(EvmSercompatibility = 1, MexCompatibility, MexCompatibilityOFF)
             .TxttempoLavoroevmXser.Visible = Not (rh And EvmSercompatibility = 1)
-            .LblTlavoroevmser.Visible = .TxttempoLavoroevmXser.Visible
+            .LblTlavoroevmser.Visible = Not (rh And EvmSercompatibility = 1)
             .Lblfam.Text = "RTD"
             Select Case Senstype
                 Case 1 : .lblmodello.Text = "TTSER RH"
@@ -231,6 +232,8 @@ Module EvominiSerFunction
         Mexmsgboxerrcom = t("Errore di comunicazione, operazione non eseguita.", "Communication error, nothing done.")
         Mexmsgresetpicchi_ok = t("Richieste per reset picchi di temperatura e umidità OK", "Temperature and humidity peaks reset OK")
         Mexmsgresetpicchi_ko = t("Richieste per reset picchi di temperatura e umidità KO", "Temperature and humidity peaks reset KO")
+        MexCompatibility = t("Compatibilità attiva", "Compatibility enabled")
+        MexCompatibilityOFF = t("Compatibilità disabilitata", "Compatibility disabled")
         MexDeviceNoncompatible = t("Dispositivo NON compatibile", "Device NOT compatible")
         MexevmRTDrange = t("Il range di temperatura impostato NON è corretto", "The temperature range is NOT valid")
         MexevmRTDcorrErr = t("Il valore per la correzione della temperatura impostato NON è corretto", "The temperature correction value is NOT valid")

@@ -56,6 +56,7 @@ Partial Public Class FrmEvominiSer
             Exit Sub
         End If
         PublicVar.Comport = Trim(CmbCom.SelectedItem)
+        PublicVar.Spcom.Close()
         PublicVar.Spcom.PortName = PublicVar.Comport
         PublicVar.saltaCom = True
         ' Both settings keys receive the same port name.
