@@ -46,4 +46,50 @@ Public Class FrmPrincipale
         FrmSelini.Show()
     End Sub
 
+    'Il dispositivo aperto dentro la finestra principale
+    Private Function DispositivoAperto() As String
+        Return Dispositivo(MdiChildren.FirstOrDefault(Function(f) f.Visible AndAlso f IsNot FrmSelini))
+    End Function
+
+    'Salva con nome: la configurazione del dispositivo aperto in un file .plt scelto
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        Dim device As String = DispositivoAperto()
+        If device = "" Then Exit Sub
+        Dim CG As New SaveFileDialog
+        IO.Directory.CreateDirectory(pathwrite & "\ConfigEvoPlatform\" & device)
+        CG.InitialDirectory = pathwrite & "\ConfigEvoPlatform\" & device & "\"
+        CG.Filter = "Tutti i file (*.plt)|*.plt"
+        CG.FileName = NomeConfigurazione(device)
+        If CG.ShowDialog(Me) = DialogResult.OK Then
+            FileConfig = CG.FileName
+            ScriviConfigurazione(FileConfig, RecordConfigurazione(device))
+            SaveToolStripMenuItem.Enabled = True
+        End If
+        CG.Dispose()
+    End Sub
+
+    'Salva: di nuovo nel file dell'ultimo Salva con nome
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        Dim device As String = DispositivoAperto()
+        If device <> "" And FileConfig <> "" Then ScriviConfigurazione(FileConfig, RecordConfigurazione(device))
+    End Sub
+
+    'Apri configurazione: un file .plt del dispositivo aperto nei campi del suo form
+    Private Sub ApriConfigurazioneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApriConfigurazioneToolStripMenuItem.Click
+        Dim device As String = DispositivoAperto()
+        If device = "" Then Exit Sub
+        Dim AF As New OpenFileDialog
+        AF.InitialDirectory = pathwrite & "\ConfigEvoPlatform\" & device & "\"
+        AF.Filter = "Tutti i file (*.plt)|*.plt"
+        If AF.ShowDialog(Me) = DialogResult.OK Then
+            Dim campi() As String = LeggiConfigurazione(AF.FileName, device)
+            If campi Is Nothing Then
+                MsgBox(MexFileNocomp, MsgBoxStyle.Critical, MsgboxTitle)
+            Else
+                ApriConfigurazione(device, campi)
+            End If
+        End If
+        AF.Dispose()
+    End Sub
+
 End Class

@@ -2,6 +2,9 @@
 Public Class FrmSelini
 
     Private Sub ApriDispositivo(ByVal frm As Form)
+        'configurazioni (.plt) del dispositivo aperto
+        FrmPrincipale.ApriConfigurazioneToolStripMenuItem.Enabled = Dispositivo(frm) <> ""
+        FrmPrincipale.SaveAsToolStripMenuItem.Enabled = Dispositivo(frm) <> ""
         frm.MdiParent = FrmPrincipale
         frm.Show()
         Me.Hide()
