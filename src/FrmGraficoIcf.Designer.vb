@@ -139,7 +139,6 @@ Partial Class FrmGraficoIcf
         Me.GrbIcfGraph.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.GrbIcfGraph.AutoSize = True
         Me.GrbIcfGraph.BackColor = System.Drawing.Color.Transparent
         Me.GrbIcfGraph.Controls.Add(Me.lblVal)
         Me.GrbIcfGraph.Controls.Add(Me.Label2)

@@ -43,15 +43,13 @@ Public Class FrmGraficoIcf
                 If Not Directory.Exists(pathwrite) Then
                     Directory.CreateDirectory(pathwrite)
                 End If
-                ' Windows paths are case-insensitive, so "IcFlow" and "Icflow" name the same
-                ' folder.
                 If Not Directory.Exists(pathwrite & "\DataEvoPlatform\IcFlow") Then
-                    Directory.CreateDirectory(pathwrite & "\DataEvoPlatform\Icflow")
+                    Directory.CreateDirectory(pathwrite & "\DataEvoPlatform\IcFlow")
                 End If
                 ' The header is written only when the file is new. Starting again within the same
                 ' second reuses the existing file.
-                If Not File.Exists(pathwrite & "\DataEvoPlatform\Icflow\" & datafile & snicf & ".csv") Then
-                    Dim pathtemp As String = pathwrite & "\DataEvoPlatform\Icflow\" & datafile & snicf & ".csv"
+                If Not File.Exists(pathwrite & "\DataEvoPlatform\IcFlow\" & datafile & snicf & ".csv") Then
+                    Dim pathtemp As String = pathwrite & "\DataEvoPlatform\IcFlow\" & datafile & snicf & ".csv"
                     Dim sw As StreamWriter
                     sw = File.AppendText(pathtemp)
                     If Lingua = 0 Then
@@ -229,7 +227,7 @@ Public Class FrmGraficoIcf
 
     Private Sub ChkLog_CheckedChanged(sender As Object, e As EventArgs) Handles ChkLog.CheckedChanged
         If ChkLog.Checked = True Then
-            Lblpath.Text = pathwrite & "\DataEvoPlatform\Icflow"
+            Lblpath.Text = pathwrite & "\DataEvoPlatform\IcFlow"
         Else
             Lblpath.Text = ""
         End If

@@ -239,7 +239,7 @@ Partial Public Class frmIcFlow
     End Sub
 
 
-    Private Sub FrmIcFlow_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmIcFlow_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Spcom.BaudRate = 38400
 

@@ -20,6 +20,7 @@ Partial Class FrmSelini
     Private Sub InitializeComponent()
         Me.LblSelini = New System.Windows.Forms.Label()
         Me.BtnEvoWL = New System.Windows.Forms.Button()
+        Me.BtnIcFlow = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'LblSelini
@@ -39,6 +40,15 @@ Partial Class FrmSelini
         Me.BtnEvoWL.Text = "EvoWL"
         Me.BtnEvoWL.UseVisualStyleBackColor = True
         '
+        'BtnIcFlow
+        '
+        Me.BtnIcFlow.Location = New System.Drawing.Point(220, 80)
+        Me.BtnIcFlow.Name = "BtnIcFlow"
+        Me.BtnIcFlow.Size = New System.Drawing.Size(160, 60)
+        Me.BtnIcFlow.TabIndex = 4
+        Me.BtnIcFlow.Text = "IcFlow"
+        Me.BtnIcFlow.UseVisualStyleBackColor = True
+        '
         'FrmSelini
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -47,6 +57,7 @@ Partial Class FrmSelini
         Me.ControlBox = False
         Me.Controls.Add(Me.LblSelini)
         Me.Controls.Add(Me.BtnEvoWL)
+        Me.Controls.Add(Me.BtnIcFlow)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "FrmSelini"
         Me.Text = "Selezione iniziale"
@@ -58,4 +69,5 @@ Partial Class FrmSelini
 
     Friend WithEvents LblSelini As System.Windows.Forms.Label
     Friend WithEvents BtnEvoWL As System.Windows.Forms.Button
+    Friend WithEvents BtnIcFlow As System.Windows.Forms.Button
 End Class

@@ -11,4 +11,8 @@ Public Class FrmSelini
         ApriDispositivo(frmEvoWL)
     End Sub
 
+    Private Sub BtnIcFlow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnIcFlow.Click
+        ApriDispositivo(frmIcFlow)
+    End Sub
+
 End Class

@@ -1,4 +1,35 @@
 Partial Module IcflowFunction
+    ''' <summary>
+    ''' Sends one frame to the IcFlow on Spcom (the 6-byte request STX, 6, 1, command, XOR, ETX or the
+    ''' 37-byte write block) and returns the replyLength bytes read back. With no full reply within
+    ''' timeout ms it sets Errfunz and byte 0 of the result is &amp;H63.
+    ''' </summary>
+    Function TRASMETTIicflow(ByVal frame As Byte(), ByVal timeout As Integer, ByVal replyLength As Integer) As Byte()
+        Dim risposta(replyLength - 1) As Byte
+        Dim n As Integer = 0
+        Errfunz = False
+        Try
+            If Not Spcom.IsOpen Then Spcom.Open()
+            Spcom.DiscardInBuffer()
+            Spcom.Write(frame, 0, frame.Length)
+            Dim sw As Stopwatch = Stopwatch.StartNew()
+            Do While n < replyLength And sw.ElapsedMilliseconds <= timeout
+                If Spcom.BytesToRead > 0 Then
+                    n += Spcom.Read(risposta, n, Math.Min(Spcom.BytesToRead, replyLength - n))
+                Else
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(1)
+                End If
+            Loop
+        Catch ex As Exception
+        End Try
+        If n < replyLength Then
+            Errfunz = True
+            risposta(0) = &H63
+        End If
+        Return risposta
+    End Function
+
     Function ReadIcFlowOnline() As UShort
         Dim y As Double
         Dim ii As Integer = 1

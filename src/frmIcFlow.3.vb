@@ -381,7 +381,7 @@ Partial Public Class frmIcFlow
         FrmGraficoIcf.ShowDialog()
     End Sub
 
-    Private Sub FrmIcFlow_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmIcFlow_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim CG As New SaveFileDialog
 
 

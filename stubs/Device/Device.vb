@@ -107,6 +107,7 @@ Module Device
     ''' <summary>The reply of the device kind the data file names.</summary>
     Function Respond(ByVal req() As Byte) As Byte()
         Select Case Kind
+            Case "icflow" : Return IcFlow.Risposta(req)
             Case Else : Return Answer(req)
         End Select
     End Function
