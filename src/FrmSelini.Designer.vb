@@ -23,6 +23,7 @@ Partial Class FrmSelini
         Me.BtnEvominiSer = New System.Windows.Forms.Button()
         Me.BtnM12TXLeggi = New System.Windows.Forms.Button()
         Me.BtnM12TXNuovo = New System.Windows.Forms.Button()
+        Me.BtnIcFlow = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'LblSelini
@@ -67,6 +68,14 @@ Partial Class FrmSelini
         Me.BtnM12TXNuovo.TabIndex = 6
         Me.BtnM12TXNuovo.Text = "M12TX - Nuovo progetto"
         Me.BtnM12TXNuovo.UseVisualStyleBackColor = True
+        'BtnIcFlow
+        '
+        Me.BtnIcFlow.Location = New System.Drawing.Point(400, 80)
+        Me.BtnIcFlow.Name = "BtnIcFlow"
+        Me.BtnIcFlow.Size = New System.Drawing.Size(160, 60)
+        Me.BtnIcFlow.TabIndex = 7
+        Me.BtnIcFlow.Text = "IcFlow"
+        Me.BtnIcFlow.UseVisualStyleBackColor = True
         '
         'FrmSelini
         '
@@ -79,6 +88,7 @@ Partial Class FrmSelini
         Me.Controls.Add(Me.BtnEvominiSer)
         Me.Controls.Add(Me.BtnM12TXLeggi)
         Me.Controls.Add(Me.BtnM12TXNuovo)
+        Me.Controls.Add(Me.BtnIcFlow)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "FrmSelini"
         Me.Text = "Selezione iniziale"
@@ -93,4 +103,5 @@ Partial Class FrmSelini
     Friend WithEvents BtnEvominiSer As System.Windows.Forms.Button
     Friend WithEvents BtnM12TXLeggi As System.Windows.Forms.Button
     Friend WithEvents BtnM12TXNuovo As System.Windows.Forms.Button
+    Friend WithEvents BtnIcFlow As System.Windows.Forms.Button
 End Class

@@ -52,4 +52,10 @@ Public Class FrmSelini
         FrmEvominiX.Cmbunit.SelectedIndex = Gradi
     End Sub
 
+    'IcFlow: FrmIcFlow_Load imposta il form con i controlli saltati (e li riattiva)
+    Private Sub BtnIcFlow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnIcFlow.Click
+        saltaComini = True
+        ApriDispositivo(frmIcFlow)
+    End Sub
+
 End Class

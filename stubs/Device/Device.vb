@@ -110,6 +110,7 @@ Module Device
         Select Case Kind
             Case "evominiser" : Return EvominiSer.Answer(req)
             Case "m12tx" : Return M12TX.Respond(req)
+            Case "icflow" : Return IcFlow.Risposta(req)
             Case Else : Return Answer(req)
         End Select
     End Function
