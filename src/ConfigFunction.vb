@@ -4,23 +4,40 @@ Imports System.IO
 ''' Configuration files (.plt) of the device forms: the record "Config &lt;device&gt;;" with each field
 ''' ending in ";", then Crc32's crcstring of the record, the whole through EncryptDecrypt with
 ''' "CONFIG_ENCRYPTION_KEY" written as one line (the layout frmIcFlow's closing writes).
-''' EvominiSer and M12TX keep the fields their write sends to the device, in that order.
+''' frmIcFlow builds its record (RecordIcFlow); EvominiSer and M12TX keep the fields their write
+''' sends to the device, in that order.
 ''' </summary>
 Module ConfigFunction
 
     ''' <summary>The file of the last Save As, that Save writes again.</summary>
     Public FileConfig As String = ""
 
-    ''' <summary>Adds the CRC32 of record's bytes and writes it encrypted as one line of file.</summary>
-    Sub ScriviConfigurazione(ByVal file As String, ByVal record As String)
-        Dim tst() As Byte = New Byte(Len(record) - 1) {}
+    ''' <summary>Adds the CRC32 of the record's bytes and writes it encrypted as one line of file.</summary>
+    Sub ScriviConfigurazione(ByVal file As String, ByVal datiAll As String)
+        ' One byte per character, taken from Asc. A character whose Asc code is above 255
+        ' cannot be stored in a Byte and raises an OverflowException here.
+        Dim tst() As Byte = New Byte(Len(datiAll) - 1) {}
         Dim idx As Integer
-        For idx = 0 To Len(record) - 1
-            tst(idx) = Asc(Mid(record, idx + 1, 1))
+        For idx = 0 To Len(datiAll) - 1
+            If idx = 0 Then
+                tst(idx) = Asc(Mid(datiAll, idx + 1, 1))
+            Else
+                tst(idx) = Asc(Mid(datiAll, idx + 1, 1))
+            End If
         Next
+        Dim DSPApp As ULong
+        DSPApp = Len(datiAll)
+        ' The bytes were taken before crcstring is appended, so the checksummed data is
+        ' exactly the field list ending with the last ';'.
         Crc32.ComputeChecksum(tst)
+        datiAll += crcstring
+
+        ' This StreamWriter constructor overwrites an existing file instead of appending to
+        ' it.
         Dim bw As New System.IO.StreamWriter(file)
-        bw.WriteLine(EncryptDecrypt(record & crcstring, "CONFIG_ENCRYPTION_KEY", True))
+        bw.WriteLine(EncryptDecrypt(datiAll, "CONFIG_ENCRYPTION_KEY", True))
+
+
         bw.Close()
         bw.Dispose()
     End Sub
@@ -46,16 +63,19 @@ Module ConfigFunction
     Function Dispositivo(ByVal frm As Form) As String
         If TypeOf frm Is FrmEvominiSer Then Return "EvominiSer"
         If TypeOf frm Is FrmEvominiX Then Return "M12TX"
+        If TypeOf frm Is frmIcFlow Then Return "IcFlow"
         Return ""
     End Function
 
     ''' <summary>The default file name: the device and its serial number or name.</summary>
     Function NomeConfigurazione(ByVal device As String) As String
         If device = "EvominiSer" Then Return "EvominiSer_" & FrmEvominiSer.TxtSNevmXser.Text
+        If device = "IcFlow" Then Return "IcFlow_" & frmIcFlow.TxtsnIcf.Text
         Return "M12TX_" & FrmEvominiX.Txtetichetta.Text
     End Function
 
     Function RecordConfigurazione(ByVal device As String) As String
+        If device = "IcFlow" Then Return frmIcFlow.RecordIcFlow()
         Dim campi As New List(Of String)
         If device = "EvominiSer" Then
             With FrmEvominiSer
@@ -132,6 +152,24 @@ Module ConfigFunction
                 .Txtrifutente.Text = c(16)
                 .TxtDesc.Text = c(17)
                 .Txtmexemvx.Text = c(18)
+            End With
+        ElseIf device = "IcFlow" Then
+            With frmIcFlow
+                .CmbTipooutIcf.SelectedIndex = c(0)
+                .TxtzeroIcf.Text = c(1)
+                .TxtFondoIcf.Text = c(2)
+                .TxtguadagnoIcf.Text = c(3)
+                .TxtOffsetIcf.Text = c(4)
+                .TxtPfteoIcf.Text = c(5)
+                .TxtPfutenteIcf.Text = c(6)
+                .TxtBarIcf.Text = c(7)
+                .TxtKiIcf.Text = c(8)
+                .CmbCondottoIcf.SelectedIndex = c(9)
+                .TxtDiamHIcf.Text = c(10)
+                .TxtScabIcf.Text = c(11)
+                .TxtBaseIcf.Text = c(12)
+                .TxtDiameqIcf.Text = c(13)
+                .TxtSezIcf.Text = c(14)
             End With
         End If
     End Sub

@@ -420,75 +420,56 @@ Partial Public Class frmIcFlow
         ' If the save dialog is cancelled, nothing is written and the form closes anyway, because
         ' e.Cancel stays False.
         If CG.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            ' The field order below is the file layout, and a reader must parse it in the same
-            ' order. Every field ends with ';', so an empty textbox still keeps its slot, e.g.
-            ' "Config IcFlow;0;;100;".
-            datiAll = "Config IcFlow;"
-
-            ' Combo boxes are saved as their index, and -1 is written when nothing is selected.
-            datiAll = datiAll & CmbTipooutIcf.SelectedIndex & ";" 'tipo di unità
-
-            datiAll = datiAll & TxtzeroIcf.Text & ";"
-
-            datiAll = datiAll & TxtFondoIcf.Text & ";"
-
-            datiAll = datiAll & TxtguadagnoIcf.Text & ";" 'guadagno
-
-
-            datiAll = datiAll & TxtOffsetIcf.Text & ";"
-
-            datiAll = datiAll & TxtPfteoIcf.Text & ";"
-
-            datiAll = datiAll & TxtPfutenteIcf.Text & ";"
-
-            datiAll = datiAll & TxtBarIcf.Text & ";"
-
-            datiAll = datiAll & TxtKiIcf.Text & ";"
-
-            datiAll = datiAll & CmbCondottoIcf.SelectedIndex & ";"
-
-            datiAll = datiAll & TxtDiamHIcf.Text & ";"
-
-            datiAll = datiAll & TxtScabIcf.Text & ";"
-
-            datiAll = datiAll & TxtBaseIcf.Text & ";"
-
-            datiAll = datiAll & TxtDiameqIcf.Text & ";"
-
-            datiAll = datiAll & TxtSezIcf.Text & ";"
-
-            ' One byte per character, taken from Asc. A character whose Asc code is above 255
-            ' cannot be stored in a Byte and raises an OverflowException here.
-            Dim tst() As Byte = New Byte(Len(datiAll) - 1) {}
-            Dim idx As Integer
-            For idx = 0 To Len(datiAll) - 1
-                If idx = 0 Then
-                    tst(idx) = Asc(Mid(datiAll, idx + 1, 1))
-                Else
-                    tst(idx) = Asc(Mid(datiAll, idx + 1, 1))
-                End If
-            Next
-            Dim DSPApp As ULong
-            DSPApp = Len(datiAll)
-            ' The bytes were taken before crcstring is appended, so the checksummed data is
-            ' exactly the field list ending with the last ';'.
-            Crc32.ComputeChecksum(tst)
-            datiAll += crcstring
-
-            ' This StreamWriter constructor overwrites an existing file instead of appending to
-            ' it.
-            Dim bw As New System.IO.StreamWriter(CG.FileName)
-            bw.WriteLine(EncryptDecrypt(datiAll, "CONFIG_ENCRYPTION_KEY", True))
-
-
-            bw.Close()
-            bw.Dispose()
+            datiAll = RecordIcFlow()
+            ScriviConfigurazione(CG.FileName, datiAll)
             ' When Newtamplate is 0, the application ends after saving; otherwise only this form
             ' closes.
             If Newtamplate = 0 Then End
         End If
         CG.Dispose()
     End Sub
+
+    ''' <summary>The configuration record (.plt) of the form, as the closing and File › Salva write it.</summary>
+    Public Function RecordIcFlow() As String
+        ' The field order below is the file layout, and a reader must parse it in the same
+        ' order. Every field ends with ';', so an empty textbox still keeps its slot, e.g.
+        ' "Config IcFlow;0;;100;".
+        datiAll = "Config IcFlow;"
+
+        ' Combo boxes are saved as their index, and -1 is written when nothing is selected.
+        datiAll = datiAll & CmbTipooutIcf.SelectedIndex & ";" 'tipo di unità
+
+        datiAll = datiAll & TxtzeroIcf.Text & ";"
+
+        datiAll = datiAll & TxtFondoIcf.Text & ";"
+
+        datiAll = datiAll & TxtguadagnoIcf.Text & ";" 'guadagno
+
+
+        datiAll = datiAll & TxtOffsetIcf.Text & ";"
+
+        datiAll = datiAll & TxtPfteoIcf.Text & ";"
+
+        datiAll = datiAll & TxtPfutenteIcf.Text & ";"
+
+        datiAll = datiAll & TxtBarIcf.Text & ";"
+
+        datiAll = datiAll & TxtKiIcf.Text & ";"
+
+        datiAll = datiAll & CmbCondottoIcf.SelectedIndex & ";"
+
+        datiAll = datiAll & TxtDiamHIcf.Text & ";"
+
+        datiAll = datiAll & TxtScabIcf.Text & ";"
+
+        datiAll = datiAll & TxtBaseIcf.Text & ";"
+
+        datiAll = datiAll & TxtDiameqIcf.Text & ";"
+
+        datiAll = datiAll & TxtSezIcf.Text & ";"
+
+        Return datiAll
+    End Function
 
     ''' <summary>
     ''' This dialog is modal, so this form waits until FrmGraficoIcf is closed.

@@ -229,4 +229,25 @@ Public Class IcFlowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ConfigurationFileOpensAgainIntoTheForm()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Clic(frm.BtnLeggi_Icf)
+                Dim file As String = Path.GetTempFileName()
+                Dim salvato As String = Platform.RecordConfigurazione("IcFlow")
+                Platform.ScriviConfigurazione(file, salvato)
+                frm.TxtFondoIcf.Text = "150"
+                frm.CmbCondottoIcf.SelectedIndex = 1
+                Assert.NotEqual(salvato, Platform.RecordConfigurazione("IcFlow"))
+                Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+                Assert.Equal(salvato, Platform.RecordConfigurazione("IcFlow"))
+                Assert.Null(Platform.LeggiConfigurazione(file, "EvominiSer"))
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
 End Class
