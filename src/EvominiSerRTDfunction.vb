@@ -94,7 +94,7 @@ Module EvominiSerRTDfunction
                         ' these bytes enter the CRC.
                         Allbyte = Allbyte + Mid(linearray(cnt), 7, 32)
                         If cnt = 1 Then
-                            FrmEvominiSerBoot.LbltxtAddress.Text = Hex(listaindirizzi(0))
+                            FrmEvominiSerBoot.LbltxtAddress.Text = listaindirizzi(0)
                         End If
                     Else
                         ' The CRC is taken as the 8 hex chars starting at char 6 of the last line.

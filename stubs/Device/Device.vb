@@ -35,7 +35,10 @@ Module Device
             Dim received As New BlockingCollection(Of Byte)
             Dim reader As New Threading.Thread(
                 Sub()
-                    Dim buf(255) As Byte
+                    ' More than the stream's own 4096-byte buffer: Mono's FileStream then reads the
+                    ' line straight, where it would wait to fill a request from its buffer (a
+                    ' 257-byte frame came as 256 bytes, the last one with the next frame).
+                    Dim buf(8191) As Byte
                     Do
                         Dim n As Integer = line.Read(buf, 0, buf.Length)
                         If n <= 0 Then Exit Do

@@ -8,12 +8,20 @@
 ' the firmware revision (input 202) and inputs 203..214. The process values read are the
 ' sensor's (the values of the data file) plus the offsets written, with their peaks and the dew
 ' point following them.
+' The bootloader (see Bootloader) is entered by holding 101 = 29 after 104 = 1324, by GS "BOOT"
+' (taken as sent while the device waits for it at power-on: answered 73h 13h by an I2C model,
+' 82h 13h by an RTD board, type 10 and up in holding 152), or from the start with "boot 1" in
+' the data file; with "flash <file>" the stand-in writes there, as hex text, what it has flashed.
 Module EvominiSer
 
     Private Sensore As Dictionary(Of Integer, Integer)
+    Private indirizzo As Integer
+    Private attesaCrc As Boolean
+    Private ReadOnly flash As New SortedDictionary(Of Integer, Byte())
 
     Function Answer(ByVal req() As Byte) As Byte()
         InputsFromHolding = True
+        If Settings.ContainsKey("boot") AndAlso Settings("boot") = "1" Then Return Bootloader(req)
         Misura()
         If req(0) = 29 Then Return Comando(Text.Encoding.ASCII.GetString(req, 1, req.Length - 1))
         ' The RTD block reads back with the firmware revision in input 202: inputs 203.. are holding 202..
@@ -35,6 +43,11 @@ Module EvominiSer
             Next
         End If
         If Holding.ContainsKey(51) Then SlaveAddress = CByte(Holding(51))
+        If Holding(101) = 29 AndAlso Holding(104) = 1324 Then
+            Holding(101) = 0
+            Holding(104) = 0
+            Settings("boot") = "1"
+        End If
         Return reply
     End Function
 
@@ -70,6 +83,59 @@ Module EvominiSer
         Return If(registro > 32767, registro - 65536, registro)
     End Function
 
+    ''' <summary>
+    ''' "@S" + speed code + CR: boot type (0 I2C, 10 RTD), boot version (input 73), 13h, and the
+    ''' flash is erased; 00 hi lo 18h: the next block goes to hi lo (25h); 256 bytes and their
+    ''' checksum (the XOR of the bytes, negated): the block is flashed (22h, 23h for a bad checksum);
+    ''' 00 hi lo 20h: the block at hi lo and its checksum; 00 00 00 22h (25h) then the CRC32 of the
+    ''' flash, 4 bytes high first (22h when it matches, 23h when not); 00 00 00 21h: back to the
+    ''' application (25h). Anything else gets no answer.
+    ''' </summary>
+    Function Bootloader(ByVal req() As Byte) As Byte()
+        If attesaCrc And req.Length = 4 Then
+            attesaCrc = False
+            Return {If(Crc32(flash.Values.SelectMany(Function(b) b)) = BitConverter.ToUInt32(req.Reverse().ToArray(), 0), &H22, &H23)}
+        End If
+        If req.Length = 4 AndAlso req(0) = AscW("@"c) AndAlso req(1) = AscW("S"c) Then
+            flash.Clear()
+            Return {If(Holding(152) >= 10, 10, 0), If(Inputs.ContainsKey(73), Inputs(73), 0), &H13}
+        End If
+        If req.Length = 257 Then
+            Dim blocco() As Byte = req.Take(256).ToArray()
+            If Checksum(blocco) <> req(256) Then Return {&H23}
+            flash(indirizzo) = blocco
+            If Settings.ContainsKey("flash") Then IO.File.WriteAllText(Settings("flash"), String.Concat(flash.Values.SelectMany(Function(b) b).Select(Function(b) b.ToString("X2"))))
+            Return {&H22}
+        End If
+        If req.Length <> 4 OrElse req(0) <> 0 Then Return Nothing
+        Select Case req(3)
+            Case &H18 : indirizzo = req(1) * 256 + req(2)
+            Case &H20
+                Dim blocco() As Byte = Nothing
+                If Not flash.TryGetValue(req(1) * 256 + req(2), blocco) Then blocco = Enumerable.Repeat(CByte(&HFF), 256).ToArray()
+                Return blocco.Concat({Checksum(blocco)}).ToArray()
+            Case &H22 : attesaCrc = True
+            Case &H21 : Settings("boot") = "0"
+            Case Else : Return Nothing
+        End Select
+        Return {&H25}
+    End Function
+
+    Function Checksum(ByVal blocco() As Byte) As Byte
+        Return CByte((256 - blocco.Aggregate(0, Function(x, b) x Xor b)) And &HFF)
+    End Function
+
+    Function Crc32(ByVal dati As IEnumerable(Of Byte)) As UInteger
+        Dim crc As UInteger = &HFFFFFFFFUI
+        For Each b As Byte In dati
+            crc = crc Xor b
+            For bit As Integer = 1 To 8
+                crc = If((crc And 1UI) <> 0, (crc >> 1) Xor &HEDB88320UI, crc >> 1)
+            Next
+        Next
+        Return Not crc
+    End Function
+
     Function Comando(ByVal testo As String) As Byte()
         Select Case testo
             Case "BAUD" : Comunicazione(Holding(51))
@@ -78,6 +144,9 @@ Module EvominiSer
                 Comunicazione(1)
                 Holding(56) = 0
                 ResetPicchi()
+            Case "BOOT"
+                Settings("boot") = "1"
+                Return {If(Holding(152) >= 10, &H82, &H73), &H13}
             Case Else : Return Nothing
         End Select
         SlaveAddress = CByte(Holding(51))
