@@ -82,6 +82,8 @@ Module ModbusFunction
         Dim sw As Stopwatch = Stopwatch.StartNew()
         Do While n < attesi
             If sw.ElapsedMilliseconds > 500 + Mbdelay Then
+                'nessuna risposta: la porta torna chiusa, come Btnbootonly_Click la vuole
+                Spcom.Close()
                 ErrMb = True
                 Exit Sub
             End If
