@@ -87,16 +87,11 @@ Module EvominiSerFunction
         Dim rh As Boolean = Senstype = 1
         With FrmEvominiSer
             For Each c As Control In {.lblRHonline, .LblonlineRh, .lblpercRHonline, .lblMinRHonline, .LblonlineRhMin, .lblpercRHminonline,
-                                      .lblMaxRHonline, .LblonlineRhMax, .lblpercRHmaxonline, .lblbiasRHevmser, .TxtBiasURevmser, .lblpercRHbias}
+                                      .lblMaxRHonline, .LblonlineRhMax, .lblpercRHmaxonline, .lblbiasRHevmser, .TxtBiasURevmser, .lblpercRHbias,
+                                      .lblrugiadaonline, .Lblonlinedwpoint, .lblgrrugiadaonline, .BtnCompatibility, .LblComp,
+                                      .Lblcompatibilitaevmser, .Txtcompatibilitaevmser}
                 c.Visible = rh
             Next
-            For Each c As Control In {.lblrugiadaonline, .Lblonlinedwpoint, .lblgrrugiadaonline}
-                c.Visible = rh
-            Next
-            .BtnCompatibility.Visible = rh
-            .LblComp.Visible = rh
-            .Lblcompatibilitaevmser.Visible = rh
-            .Txtcompatibilitaevmser.Visible = rh
             .BtnCompatibility.BackColor = If(EvmSercompatibility = 1, Color.LimeGreen, Color.LightGray)
             .Txtcompatibilitaevmser.Text = If(EvmSercompatibility = 1, "ON", "OFF")
             .LblComp.Text = If(EvmSercompatibility = 1, MexCompatibility, MexCompatibilityOFF)
@@ -339,7 +334,7 @@ Module EvominiSerFunction
         Dim esito As String = LeggiOnline(add, Sensore.MaxUR + 1)
         If esito <> "OK" Then Return esito
         With FrmEvominiSer
-            If Not (Errincorso(0) Or Errincorso(1) Or Errincorso(2) Or Errincorso(4)) Then
+            If Not Bloccata() Then
                 .LblOnlineTemp.Text = Temperatura(Registro(Sensore.Temp))
                 .Lblonlinedwpoint.Text = Temperatura(Registro(Sensore.DewPoint))
                 .LblonlineTMin.Text = Temperatura(Registro(Sensore.MinTemp))
@@ -362,7 +357,7 @@ Module EvominiSerFunction
         Dim esito As String = LeggiOnline(add, Sensore.MaxTemp + 1)
         If esito <> "OK" Then Return esito
         With FrmEvominiSer
-            If Not (Errincorso(0) Or Errincorso(1) Or Errincorso(2) Or Errincorso(4)) Then
+            If Not Bloccata() Then
                 .LblOnlineTemp.Text = Temperatura(Registro(Sensore.Temp))
                 .LblonlineTMin.Text = Temperatura(Registro(Sensore.MinTemp))
                 .LblonlineTMax.Text = Temperatura(Registro(Sensore.MaxTemp))
@@ -376,7 +371,7 @@ Module EvominiSerFunction
         Dim esito As String = LeggiOnline(add, Sensore.MaxLux + 2)
         If esito <> "OK" Then Return esito
         With FrmEvominiSer
-            If Not (Errincorso(0) Or Errincorso(1) Or Errincorso(2) Or Errincorso(4)) Then
+            If Not Bloccata() Then
                 .LblOnlineTemp.Text = Format((Registro(Sensore.Lux) * 65536 + Registro(Sensore.Lux + 1)) / 100, "0.00")
                 .LblonlineTMin.Text = Format((Registro(Sensore.MinLux) * 65536 + Registro(Sensore.MinLux + 1)) / 100, "0.00")
                 .LblonlineTMax.Text = Format((Registro(Sensore.MaxLux) * 65536 + Registro(Sensore.MaxLux + 1)) / 100, "0.00")
@@ -475,6 +470,11 @@ Module EvominiSerFunction
         Return registro \ 100 & "." & Format(registro Mod 100, "00")
     End Function
 
+    ''' <summary>A latched error that makes the readings meaningless (short circuit, EEPROM, no sensor, unknown sensor).</summary>
+    Private Function Bloccata() As Boolean
+        Return Errincorso(0) Or Errincorso(1) Or Errincorso(2) Or Errincorso(4)
+    End Function
+
     Private Function Scarica(ByVal url As String) As Byte()
         Dim servizio As New Uri(My.Settings.URLServizioFW)
         Dim richiesta As HttpWebRequest = WebRequest.Create(New Uri(servizio, New Uri(url).PathAndQuery))
@@ -527,7 +527,7 @@ Module EvominiSerFunction
                     End If
                 Next
                 If outrw <> 0 And Not Errincorso.Take(8).Contains(True) Then .Txtonlineersistema.Text = "- - -"
-                If Errincorso(0) Or Errincorso(1) Or Errincorso(2) Or Errincorso(4) Then
+                If Bloccata() Then
                     For Each l As Label In {.LblOnlineTemp, .Lblonlinedwpoint, .LblonlineTMin, .LblonlineTMax}
                         l.Text = "- - -"
                     Next

@@ -139,18 +139,14 @@ Module Device
                 body.Add(CByte(bits.Length))
                 body.AddRange(bits)
             Case 3, 4
-                Dim map As New Dictionary(Of Integer, Integer)(If(fc = 3, Holding, Inputs))
-                If fc = 4 And InputsFromHolding Then
-                    For Each r In Holding.Keys.Where(Function(k) Not map.ContainsKey(k))
-                        map(r) = Holding(r)
-                    Next
-                End If
+                Dim map = If(fc = 3, Holding, Inputs)
                 If value < 1 OrElse value > 125 Then Return Exception(fc, 3)
-                If Not Enumerable.Range(start, value).All(Function(r) map.ContainsKey(r)) Then Return Exception(fc, 2)
                 body.Add(CByte(value * 2))
                 For r As Integer = start To start + value - 1
-                    body.Add(CByte(map(r) >> 8))
-                    body.Add(CByte(map(r) And &HFF))
+                    Dim v As Integer
+                    If Not map.TryGetValue(r, v) AndAlso Not (fc = 4 AndAlso InputsFromHolding AndAlso Holding.TryGetValue(r, v)) Then Return Exception(fc, 2)
+                    body.Add(CByte(v >> 8))
+                    body.Add(CByte(v And &HFF))
                 Next
             Case 5
                 If Not Coils.ContainsKey(start) Then Return Exception(fc, 2)

@@ -26,7 +26,7 @@ Public Class ConfigTests
     <Fact>
     Public Sub EvominiSerConfigurationSavedAndOpenedAgain()
         Using line As New DeviceLine
-            line.Start(IO.File.ReadAllLines(Path.Combine(Dati, "evominiser-rtd.txt")).Concat({"holding 51 1", "address 1"}).ToArray())
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
             Forms.FrmPrincipale.Show()
             Spcom.PortName = line.Port
             Clic(Forms.FrmSelini.BtnEvominiSer)
@@ -65,15 +65,5 @@ Public Class ConfigTests
         IO.File.WriteAllText(File, EncryptDecrypt(testo.Replace(";2;", ";3;"), "CONFIG_ENCRYPTION_KEY", True))
         Assert.Null(LeggiConfigurazione(File, "M12TX"))
     End Sub
-
-    Private Shared ReadOnly Property Dati As String
-        Get
-            Dim dir As String = Path.GetDirectoryName(GetType(ConfigTests).Assembly.Location)
-            Do Until Directory.Exists(Path.Combine(dir, "stubs"))
-                dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
-            Loop
-            Return Path.Combine(dir, "stubs/Device")
-        End Get
-    End Property
 
 End Class

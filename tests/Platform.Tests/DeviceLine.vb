@@ -28,14 +28,24 @@ Public Class DeviceLine
     Public Sub Start(ByVal ParamArray map() As String)
         Dim data As String = Path.GetTempFileName()
         File.WriteAllLines(data, map)
+        Dim exe As String = Radice("stubs/Device/bin/Debug/net48/Device.exe")
+        device = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Far} {data}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        device.StandardOutput.ReadLine()
+    End Sub
+
+    ''' <summary>A path of the checkout (the folder holding stubs/).</summary>
+    Public Shared Function Radice(ByVal nome As String) As String
         Dim dir As String = Path.GetDirectoryName(GetType(DeviceLine).Assembly.Location)
         Do Until Directory.Exists(Path.Combine(dir, "stubs"))
             dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
         Loop
-        Dim exe As String = Path.Combine(dir, "stubs/Device/bin/Debug/net48/Device.exe")
-        device = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Far} {data}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        device.StandardOutput.ReadLine()
-    End Sub
+        Return Path.Combine(dir, nome)
+    End Function
+
+    ''' <summary>The lines of a data file of stubs/Device, then these.</summary>
+    Public Shared Function Dati(ByVal nome As String, ByVal ParamArray altre() As String) As String()
+        Return File.ReadAllLines(Radice("stubs/Device/" & nome)).Concat(altre).ToArray()
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Platform.Spcom.Close()

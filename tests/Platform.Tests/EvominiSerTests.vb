@@ -6,15 +6,6 @@ Public Class EvominiSerTests
 
     Private Shared ReadOnly Forms As Platform.My.MyProject.MyForms = Platform.My.MyProject.Forms
 
-    ''' <summary>The lines of a data file of stubs/Device, then these.</summary>
-    Private Shared Function Dati(ByVal nome As String, ByVal ParamArray altre() As String) As String()
-        Dim dir As String = Path.GetDirectoryName(GetType(EvominiSerTests).Assembly.Location)
-        Do Until Directory.Exists(Path.Combine(dir, "stubs"))
-            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
-        Loop
-        Return File.ReadAllLines(Path.Combine(dir, "stubs/Device", nome)).Concat(altre).ToArray()
-    End Function
-
     ''' <summary>FrmSelini's EvominiSer button on the line's port, in Italian and °C, as a user starts it.</summary>
     Private Shared Function Apri(ByVal line As DeviceLine) As FrmEvominiSer
         Forms.FrmPrincipale.Show()
@@ -62,7 +53,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub ReadFillsTheFormFromATemperatureAndHumidityDevice()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
             Dim frm = Letto(line)
             Assert.Equal("TRH1", frm.TxtnomeevmXser.Text)
             Assert.Equal("2.02", frm.TxtvSWevmXser.Text)
@@ -80,7 +71,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub ReadOfAnRtdBoardFillsTheSensorPages()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rtd.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt"))
             Dim frm = Apri(line)
             frm.CmbIndMbpc.SelectedIndex = 2
             Assert.Equal({"Lettura OK"}, Rispondi(Sub() Clic(frm.BtnLeggi_evmser)))
@@ -100,7 +91,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub SearchFindsTheAddress()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rtd.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt"))
             Dim frm = Apri(line)
             Assert.Equal({"Dispositivo trovato. indirizzo: 3"}, Rispondi(Sub() Clic(frm.Imgcercaind)))
             Assert.Equal(3, Address)
@@ -130,7 +121,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub WriteChangesTheDeviceThatThenAnswersAtItsNewAddress()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
             Dim frm = Letto(line)
             frm.CmbIndMbevmser.SelectedIndex = 6
             frm.Cmbparitambevmser.SelectedIndex = 1
@@ -150,7 +141,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub WriteRefusesAnEmptyNameAndAResistanceOutOfRange()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
             Dim frm = Letto(line)
             frm.TxtRes_evmser.Text = N("102.5")
             Assert.Equal(Color.Red, frm.TxtRes_evmser.BackColor)
@@ -166,7 +157,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub OnlineReadingShowsTheValuesAndWritesTheOffset()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
             Dim frm = Letto(line)
             Clic(frm.BtnReadT)
             Attendi(600)
@@ -187,7 +178,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub OnlineReadingOfTemperatureAndLuxDevicesAndTheSystemErrors()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-t.txt"))
+            line.Start(DeviceLine.Dati("evominiser-t.txt"))
             Dim frm = Letto(line)
             Clic(frm.BtnReadT)
             Attendi(600)
@@ -195,7 +186,7 @@ Public Class EvominiSerTests
             Assert.Equal(N("-3.2"), frm.LblOnlineTemp.Text)
         End Using
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-lux.txt", "input 0 8"))
+            line.Start(DeviceLine.Dati("evominiser-lux.txt", "input 0 8"))
             Dim frm = Letto(line)
             Clic(frm.BtnReadT)
             Attendi(600)
@@ -210,7 +201,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub CorrectionPointsTakeTheTemperatureOfTheBoard()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
             Dim frm = Letto(line)
             Clic(frm.BtnReadMax_evmser)
             Assert.Equal(N("-12.5"), frm.TxtCorrErr_TH_evmser.Text)
@@ -223,7 +214,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub CoilsFastStartAndCompatibilityAreWritten()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
             Dim frm = Letto(line)
             Clic(frm.Chkwatchstate)
             frm.Chkwatch.Checked = True
@@ -243,7 +234,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub ResetOfThePeaksAndOfTheDevice()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt", "holding 51 5", "address 5", "coil 7 1"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt", "holding 51 5", "address 5", "coil 7 1"))
             Dim frm = Apri(line)
             frm.CmbIndMbpc.SelectedIndex = 4
             Rispondi(Sub() Clic(frm.BtnLeggi_evmser))
@@ -263,7 +254,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub CommunicationDefaultsBehindThePassword()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt", "holding 51 9", "address 9"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt", "holding 51 9", "address 9"))
             Apri(line)
             Dim dflt = Forms.FrmdefaultCOM
             dflt.Show()
@@ -289,7 +280,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub GraphPlotsWhatTheDeviceReads()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rh.txt"))
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
             Letto(line)
             Dim graf = Forms.Frmgrafico
             graf.Show()
@@ -306,7 +297,7 @@ Public Class EvominiSerTests
     <Fact>
     Public Sub PortLanguageAndUnitChoices()
         Using line As New DeviceLine
-            line.Start(Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
             Dim frm = Letto(line)
             Clic(frm.CmbCom)
             Assert.Equal(IO.Ports.SerialPort.GetPortNames().Length, frm.CmbCom.Items.Count)

@@ -15,7 +15,7 @@ Public Class FirmwareTests
     Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "fw-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        servizio = Process.Start(New ProcessStartInfo("python3", $"-u -m http.server 0 --bind 127.0.0.1 --directory ""{Radice("stubs/FirmwareService")}""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+        servizio = Process.Start(New ProcessStartInfo("python3", $"-u -m http.server 0 --bind 127.0.0.1 --directory ""{DeviceLine.Radice("stubs/FirmwareService")}""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         servizio.BeginErrorReadLine()
         Dim riga As String = servizio.StandardOutput.ReadLine()
         Platform.My.Settings.URLServizioFW = riga.Substring(riga.IndexOf("(") + 1).Split(")"c)(0)
@@ -32,17 +32,9 @@ Public Class FirmwareTests
         File.Delete(flash)
     End Sub
 
-    Private Shared Function Radice(ByVal nome As String) As String
-        Dim dir As String = Path.GetDirectoryName(GetType(FirmwareTests).Assembly.Location)
-        Do Until Directory.Exists(Path.Combine(dir, "stubs"))
-            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
-        Loop
-        Return Path.Combine(dir, nome)
-    End Function
-
     ''' <summary>The device at address 1 from a data file of stubs/Device, writing what it flashes to flash.</summary>
     Private Sub Avvia(ByVal line As DeviceLine, ByVal nome As String)
-        line.Start(File.ReadAllLines(Radice("stubs/Device/" & nome)).Concat({"holding 51 1", "address 1", "flash " & flash}).ToArray())
+        line.Start(DeviceLine.Dati(nome, "holding 51 1", "address 1", "flash " & flash))
     End Sub
 
     ''' <summary>FrmSelini's EvominiSer button on the line's port, then Leggi: the texts of the messages.</summary>
@@ -109,7 +101,7 @@ Public Class FirmwareTests
             Assert.True(frm.LblVfwupdate.Visible)
             Assert.True(File.Exists(Path.Combine(cartella, "EvominiSER_RTD-10400.evp")))
             Assert.Equal({Mexmsgbooton, mexmsgerrdownsrec_ok, "Lettura OK", msgFWdisponibile},
-                         Aggiorna(frm, Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp"), Function(b) b.BtnBoot, Function(b) b.BtnAvvia))
+                         Aggiorna(frm, DeviceLine.Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp"), Function(b) b.BtnBoot, Function(b) b.BtnAvvia))
             Assert.Equal(Allbyte, File.ReadAllText(flash))
         End Using
     End Sub
@@ -123,7 +115,7 @@ Public Class FirmwareTests
             Assert.False(frm.LblVfwupdate.Visible)
             Assert.Empty(Directory.GetFiles(cartella))
             Assert.Equal({Mexmsgbooton, mexmsgerrdownsrec_ok & vbCrLf & MexbootPWRondefault, "Lettura OK"},
-                         Aggiorna(frm, Radice("tests/Platform.Tests/Dati/EvominiSER_I2C.evp"), Function(b) b.BtnBoot, Function(b) b.BtnAvvia))
+                         Aggiorna(frm, DeviceLine.Radice("tests/Platform.Tests/Dati/EvominiSER_I2C.evp"), Function(b) b.BtnBoot, Function(b) b.BtnAvvia))
             Assert.Equal(Allbyte, File.ReadAllText(flash))
         End Using
     End Sub
@@ -135,7 +127,7 @@ Public Class FirmwareTests
             Dim frm As FrmEvominiSer = Nothing
             Letto(line, frm)
             Assert.Equal({MexAggfwNo & "(EvominiSER_I2C ) " & MexAggfwNo_1 & "(EvominiSER_RTD)"},
-                         Aggiorna(frm, Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp"), Function(b) b.BtnBoot))
+                         Aggiorna(frm, DeviceLine.Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp"), Function(b) b.BtnBoot))
             Assert.Equal("", File.ReadAllText(flash))
         End Using
     End Sub
@@ -146,7 +138,7 @@ Public Class FirmwareTests
             Avvia(line, "evominiser-rtd.txt")
             Dim frm As FrmEvominiSer = Nothing
             Letto(line, frm)
-            Dim testo As String = EncryptDecrypt(File.ReadLines(Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp")).First(), "ICSMO_!", False)
+            Dim testo As String = EncryptDecrypt(File.ReadLines(DeviceLine.Radice("tests/Platform.Tests/Dati/EvominiSER_RTD.evp")).First(), "ICSMO_!", False)
             Dim pacchetto As String = Path.Combine(cartella, "EvominiSER_RTD.evp")
             File.WriteAllText(pacchetto, EncryptDecrypt(testo.Substring(0, testo.Length - 8) & "00000000", "ICSMO_!", True))
             Assert.Equal({"CRC32 non corretto"}, Aggiorna(frm, pacchetto))

@@ -8,11 +8,7 @@ Public Class M12TXTests
 
     ''' <summary>The lines of stubs/Device/m12tx.txt with a steady sensor (50 °C), then these.</summary>
     Private Shared Function Dati(ByVal ParamArray altre() As String) As String()
-        Dim dir As String = Path.GetDirectoryName(GetType(M12TXTests).Assembly.Location)
-        Do Until File.Exists(Path.Combine(dir, "stubs/Device/m12tx.txt"))
-            dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
-        Loop
-        Return File.ReadAllLines(Path.Combine(dir, "stubs/Device/m12tx.txt")).Concat({"variazione 0"}).Concat(altre).ToArray()
+        Return DeviceLine.Dati("m12tx.txt", {"variazione 0"}.Concat(altre).ToArray())
     End Function
 
     ''' <summary>A fresh FrmEvominiX opened by FrmSelini's M12TX button (nuovo: new project), in Italian and °C.</summary>
