@@ -17,7 +17,8 @@ Module EvominiSerFunction
     ''' Sends frame (one byte a character) and returns the reply as upper-case hex text, two
     ''' digits a byte, or "Timeout" with ErrMb set when nothing comes within n * 10 + m ms. The
     ''' reply ends at a silence on the line, or after 257 bytes for okCode "33len" (a block and
-    ''' its checksum). The reply to "@S" gives DeviceTypeboot and BootVers.
+    ''' its checksum). The reply to "@S" gives DeviceTypeboot and BootVers. The port is left closed,
+    ''' as Btnbootonly_Click expects it.
     ''' </summary>
     Function TRASMETTIevmser(ByVal frame As String, ByVal n As Integer, ByVal label As String, ByVal m As Integer, ByVal z As Integer, ByVal okCode As String, ByVal errCode As String) As String
         ErrMb = False
@@ -47,6 +48,7 @@ Module EvominiSerFunction
         Catch ex As Exception
             ErrComno = True
         End Try
+        Spcom.Close()
         If reply.Count = 0 Then
             ErrMb = True
             Return "Timeout"
@@ -344,6 +346,7 @@ Module EvominiSerFunction
                 .LblonlineRhMax.Text = Format(Registro(Sensore.MaxUR) / 10, "0.0")
             End If
         End With
+        LeggiBias(add)
         Return "OK"
     End Function
 
@@ -363,6 +366,7 @@ Module EvominiSerFunction
                 .LblonlineTMax.Text = Temperatura(Registro(Sensore.MaxTemp))
             End If
         End With
+        LeggiBias(add)
         Return "OK"
     End Function
 
@@ -377,6 +381,7 @@ Module EvominiSerFunction
                 .LblonlineTMax.Text = Format((Registro(Sensore.MaxLux) * 65536 + Registro(Sensore.MaxLux + 1)) / 100, "0.00")
             End If
         End With
+        LeggiBias(add)
         Return "OK"
     End Function
 
@@ -464,6 +469,43 @@ Module EvominiSerFunction
         If Gradi = CheckGradi.Kelvin Then t += 273.15
         Return Format(t, "0.0")
     End Function
+
+    ''' <summary>
+    ''' The offsets the device holds into the Online tab while no write of theirs is pending, as
+    ''' ReadvalueonlineRTD shows its own: holding 11 temperature and 12 RH in signed tenths of °C
+    ''' and %, for type 3 holding 7..8 the lux offset in signed hundredths. Set under saltaComini,
+    ''' so that no write of them is started; one outside the editor's range is not shown.
+    ''' </summary>
+    Private Sub LeggiBias(ByVal add As Int16)
+        Dim salta As Boolean = saltaComini
+        saltaComini = True
+        Try
+            With FrmEvominiSer
+                If Senstype = 3 Then
+                    Modbus_Read_Holding_Register(messaggio, add, Sensore.LuxBias, 2, "lettura bias lux")
+                    If Not writebiaslux And ModbusFunction.GestioneErMb(3) = 0 Then
+                        Dim lux As Long = Registro(0) * 65536L + Registro(1)
+                        If Registro(0) > 32767 Then lux -= 4294967296L
+                        .TxtBiasTempevmser.Value = lux / 100
+                    End If
+                Else
+                    Modbus_Read_Holding_Register(messaggio, add, Sensore.TempBias, 2, "lettura bias")
+                    If ModbusFunction.GestioneErMb(3) = 0 Then
+                        Dim bias As Integer = Registro(0)
+                        If bias > 32767 Then bias -= 65536
+                        ' The offset is a difference of temperatures: ×9/5 in °F, the same in K.
+                        If Not writebiasT And Gradi = CheckGradi.Fahrenheit Then .TxtBiasTempevmser.Value = bias / 10 * 9 / 5
+                        If Not writebiasT And Gradi <> CheckGradi.Fahrenheit Then .TxtBiasTempevmser.Value = bias / 10
+                        bias = Registro(1)
+                        If bias > 32767 Then bias -= 65536
+                        If Senstype = 1 And Not writebiasUR Then .TxtBiasURevmser.Value = bias / 10
+                    End If
+                End If
+            End With
+        Catch
+        End Try
+        saltaComini = salta
+    End Sub
 
     ''' <summary>A version register as text: 202 gives "2.02".</summary>
     Private Function Versione(ByVal registro As Integer) As String

@@ -1159,10 +1159,10 @@ leggoskip:
                 Return myerr
 
             End Try
-            ' Accepted nominal values are 99 to 101 and 999 to 1001. Within a band, model 12, 13
+            ' Accepted nominal values are 99 to 101 and 990 to 1010. Within a band, model 12, 13
             ' or 14 selects wire index 0, 1 or 2. Models 22 to 24 apply only to the 100 band. Any
             ' other model keeps the current combo selection, but the loop still exits.
-            If (result(1) >= 999 And result(1) <= 1001) Or (result(1) >= 99 And result(1) <= 101) Then
+            If (result(1) >= 990 And result(1) <= 1010) Or (result(1) >= 99 And result(1) <= 101) Then
                 'PT100, 2W -> 100 ohm +R
                 If result(1) >= 99 And result(1) <= 101 And result(0) = 12 Then
                     FrmEvominiSer.CmbSensortype_evmser.SelectedIndex = 0
@@ -1174,13 +1174,13 @@ leggoskip:
                     FrmEvominiSer.CmbSensortype_evmser.SelectedIndex = 0
                     FrmEvominiSer.CmbSensorwire_evmser.SelectedIndex = 2
                     'PT1000, 2W -> 1000 ohm +R
-                ElseIf result(1) >= 999 And result(1) <= 1001 And result(0) = 12 Then
+                ElseIf result(1) >= 990 And result(1) <= 1010 And result(0) = 12 Then
                     FrmEvominiSer.CmbSensortype_evmser.SelectedIndex = 1
                     FrmEvominiSer.CmbSensorwire_evmser.SelectedIndex = 0
-                ElseIf result(1) >= 999 And result(1) <= 1001 And result(0) = 13 Then
+                ElseIf result(1) >= 990 And result(1) <= 1010 And result(0) = 13 Then
                     FrmEvominiSer.CmbSensortype_evmser.SelectedIndex = 1
                     FrmEvominiSer.CmbSensorwire_evmser.SelectedIndex = 1
-                ElseIf result(1) >= 999 And result(1) <= 1001 And result(0) = 14 Then
+                ElseIf result(1) >= 990 And result(1) <= 1010 And result(0) = 14 Then
                     FrmEvominiSer.CmbSensortype_evmser.SelectedIndex = 1
                     FrmEvominiSer.CmbSensorwire_evmser.SelectedIndex = 2
                 ElseIf result(1) >= 99 And result(1) <= 101 And result(0) = 22 Then

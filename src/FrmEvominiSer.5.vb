@@ -220,6 +220,10 @@ Partial Public Class FrmEvominiSer
             End If
         End If
 
+        ' Each limit was checked while a lock field was still in the old unit: checked again here.
+        TxtLlimitlock_evmser_TextChanged(sender, e)
+        TxtHlimitlock_evmser_TextChanged(sender, e)
+
         ' The live readings are blanked, not converted, so no old-unit number stays next to a new
         ' unit label. This also runs when no unit branch matched.
         LblOnlineTemp.Text = ""

@@ -262,9 +262,11 @@ Partial Public Class FrmEvominiSer
 #End Region
 
     ''' <summary>
-    ''' When the lock value changes, the low limit is checked again against the lock range only.
+    ''' When the lock value changes, the low limit is checked again against the lock range only; an
+    ''' empty limit is left to its own check.
     ''' </summary>
     Private Sub TxtLlimitlock_evmser_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtLlimitlock_evmser.TextChanged
+        If TxtLlimit_evmser.Text = "" Then Exit Sub
         Try
             If CDbl(TxtLlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Or CDbl(TxtLlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Then
                 TxtLlimit_evmser.BackColor = Color.Red
@@ -321,10 +323,11 @@ Partial Public Class FrmEvominiSer
     End Sub
 
     ''' <summary>
-    ''' When the lock value changes, the high limit is checked again against the lock range. Empty
-    ''' or non-numeric text turns red through the Catch.
+    ''' When the lock value changes, the high limit is checked again against the lock range. An
+    ''' empty limit is left to its own check; non-numeric text turns red through the Catch.
     ''' </summary>
     Private Sub TxtHlimitlock_evmser_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtHlimitlock_evmser.TextChanged
+        If TxtHlimit_evmser.Text = "" Then Exit Sub
         Try
             If CDbl(TxtHlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Then
                 TxtHlimit_evmser.BackColor = Color.Red

@@ -8,7 +8,7 @@ Partial Public Class FrmEvominiSer
     ''' <summary>The nominal resistance at 0 °C of the sensor chosen: Pt100 (index 0 and 2) or Pt1000.</summary>
     Private Sub CmbSensortype_evmser_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbSensortype_evmser.SelectedIndexChanged
         If CmbSensortype_evmser.SelectedIndex = 1 Then
-            LblRes0gradi_evmser.Text = "(999 - 1001 Ω)"
+            LblRes0gradi_evmser.Text = "(990 - 1010 Ω)"
             TxtRes_evmser.Text = "1000" & sepstr & "0"
         ElseIf CmbSensortype_evmser.SelectedIndex >= 0 Then
             LblRes0gradi_evmser.Text = "(99 - 101 Ω)"
@@ -27,8 +27,8 @@ Partial Public Class FrmEvominiSer
     End Sub
 
     ''' <summary>
-    ''' Resistance at 0 °C: two decimals at most, red outside ±1 Ω of the nominal value, the
-    ''' calibration marker shown when it differs from it.
+    ''' Resistance at 0 °C: two decimals at most, red outside ±1 % of the nominal value (99 - 101 Ω,
+    ''' 990 - 1010 Ω), the calibration marker shown when it differs from it.
     ''' </summary>
     Private Sub TxtRes_evmser_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtRes_evmser.TextChanged
         If Len(TxtRes_evmser.Text) = 1 And TxtRes_evmser.Text = sepstr Then
@@ -44,7 +44,7 @@ Partial Public Class FrmEvominiSer
         Try
             Dim nominale As Double = If(CmbSensortype_evmser.SelectedIndex = 1, 1000, 100)
             Dim res As Double = CDbl(TxtRes_evmser.Text)
-            TxtRes_evmser.BackColor = If(Math.Abs(res - nominale) > 1, Color.Red, Color.White)
+            TxtRes_evmser.BackColor = If(Math.Abs(res - nominale) > nominale / 100, Color.Red, Color.White)
             Imgres_evmser.Visible = res <> nominale
             LblResmark_evmser.Visible = res <> nominale
         Catch
@@ -79,11 +79,12 @@ Partial Public Class FrmEvominiSer
     End Sub
 
     ''' <summary>
-    ''' While the online reading runs, a changed offset is written by TmrTemp_Tick 5 s after the
-    ''' last change; the red LED shows it is pending. The temperature offset goes in tenths of °C.
+    ''' While the online reading runs, an offset changed by the user (not one set under saltaComini)
+    ''' is written by TmrTemp_Tick 5 s after the last change; the red LED shows it is pending. The
+    ''' temperature offset goes in tenths of °C.
     ''' </summary>
     Private Sub TxtBiasTempevmser_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtBiasTempevmser.ValueChanged
-        If Not TmrTemp.Enabled Then Exit Sub
+        If saltaComini Or Not TmrTemp.Enabled Then Exit Sub
         If Senstype = 3 Then
             writebiaslux = True
             Tempwritebiaslux = DateTime.Now
@@ -96,7 +97,7 @@ Partial Public Class FrmEvominiSer
     End Sub
 
     Private Sub TxtBiasURevmser_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtBiasURevmser.ValueChanged
-        If Not TmrTemp.Enabled Then Exit Sub
+        If saltaComini Or Not TmrTemp.Enabled Then Exit Sub
         ValbiasRH = CInt(TxtBiasURevmser.Value * 10)
         writebiasUR = True
         TempwritebiasU = DateTime.Now

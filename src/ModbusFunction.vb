@@ -82,7 +82,7 @@ Module ModbusFunction
         Dim sw As Stopwatch = Stopwatch.StartNew()
         Do While n < attesi
             If sw.ElapsedMilliseconds > 500 + Mbdelay Then
-                'nessuna risposta: la porta torna chiusa, come Btnbootonly_Click la vuole
+                'ogni scambio lascia la porta chiusa, come Btnbootonly_Click la vuole
                 Spcom.Close()
                 ErrMb = True
                 Exit Sub
@@ -101,6 +101,7 @@ Module ModbusFunction
                 Threading.Thread.Sleep(1)
             End If
         Loop
+        Spcom.Close()
         If CrcModbus(messaggio, n - 2) <> (messaggio(n - 2) Or (CInt(messaggio(n - 1)) << 8)) Or (messaggio(1) And &H80) <> 0 Then
             ErrMb = True
         End If

@@ -176,6 +176,47 @@ Public Class EvominiSerTests
     End Sub
 
     <Fact>
+    Public Sub OnlineReadingShowsTheDevicesOwnOffsetsAndTheFirstNudgeStartsFromThem()
+        Using line As New DeviceLine
+            line.Start(DeviceLine.Dati("evominiser-rh.txt", "holding 11 50", "holding 12 -20"))
+            Dim frm = Letto(line)
+            Clic(frm.BtnReadT)
+            Attendi(600)
+            Assert.Equal({N("5.0"), N("-2.0")}, {frm.TxtBiasTempevmser.Text, frm.TxtBiasURevmser.Text})
+            frm.TxtBiasTempevmser.UpButton()
+            Clic(frm.Btnstopread)
+            Assert.Equal(51, ValbiasTemp)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WriteGoesThroughAfterAUnitRoundTripAndWithAPt1000InItsRange()
+        Using line As New DeviceLine
+            line.Start(DeviceLine.Dati("evominiser-rh.txt"))
+            Dim frm = Letto(line)
+            frm.Cmbunit.SelectedIndex = 1
+            frm.Cmbunit.SelectedIndex = 0
+            Clic(frm.BtnReadT)
+            Attendi(300)
+            Clic(frm.Btnstopread)
+            Assert.Equal({"Questa operazione varia i parametri del dispotivo, vuoi procedere?", "Scrittura OK"},
+                         Rispondi(Sub() Clic(frm.BtnScrivi_evmser), DialogResult.Yes))
+        End Using
+        Using line As New DeviceLine
+            line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
+            Dim frm = Letto(line)
+            frm.CmbSensortype_evmser.SelectedIndex = 1
+            frm.TxtRes_evmser.Text = N("995.0")
+            Assert.Equal(Color.White, frm.TxtRes_evmser.BackColor)
+            Assert.Equal({"Questa operazione varia i parametri del dispotivo, vuoi procedere?", "Scrittura OK"},
+                         Rispondi(Sub() Clic(frm.BtnScrivi_evmser), DialogResult.Yes))
+            Assert.Equal({"Lettura OK"}, Rispondi(Sub() Clic(frm.BtnLeggi_evmser)))
+            Assert.Equal(1, frm.CmbSensortype_evmser.SelectedIndex)
+            Assert.Equal(N("995.0"), frm.TxtRes_evmser.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OnlineReadingOfTemperatureAndLuxDevicesAndTheSystemErrors()
         Using line As New DeviceLine
             line.Start(DeviceLine.Dati("evominiser-t.txt"))
@@ -186,11 +227,11 @@ Public Class EvominiSerTests
             Assert.Equal(N("-3.2"), frm.LblOnlineTemp.Text)
         End Using
         Using line As New DeviceLine
-            line.Start(DeviceLine.Dati("evominiser-lux.txt", "input 0 8"))
+            line.Start(DeviceLine.Dati("evominiser-lux.txt", "input 0 8", "holding 7 65535", "holding 8 65386"))
             Dim frm = Letto(line)
             Clic(frm.BtnReadT)
             Attendi(600)
-            Assert.Equal({N("1000.00"), N("250.00"), N("1400.00")}, {frm.LblOnlineTemp.Text, frm.LblonlineTMin.Text, frm.LblonlineTMax.Text})
+            Assert.Equal({N("998.50"), N("250.00"), N("1400.00"), N("-1.50")}, {frm.LblOnlineTemp.Text, frm.LblonlineTMin.Text, frm.LblonlineTMax.Text, frm.TxtBiasTempevmser.Text})
             Assert.Equal("lux", frm.lblgrTonline.Text)
             Assert.Equal(Errmisura & vbCrLf, frm.Txtonlineersistema.Text)
             Assert.Equal(Color.Red, frm.Txtonlineersistema.BackColor)
@@ -304,8 +345,11 @@ Public Class EvominiSerTests
             frm.CmbCom.Items.Add(line.Port)
             frm.CmbCom.SelectedItem = line.Port
             Assert.Equal(line.Port, Platform.My.Settings.ComPort_Set)
+            frm.TxtHlimit_evmser.Text = N("600.0")
+            frm.TxtLlimit_evmser.Text = N("500.0")
             frm.Cmbunit.SelectedIndex = 1
-            Assert.Equal({N("-58.0"), N("302.0")}, {frm.TxtLlimit_evmser.Text, frm.TxtHlimit_evmser.Text})
+            Assert.Equal({N("932.0"), N("1112.0")}, {frm.TxtLlimit_evmser.Text, frm.TxtHlimit_evmser.Text})
+            Assert.Equal({Color.White, Color.White}, {frm.TxtLlimit_evmser.BackColor, frm.TxtHlimit_evmser.BackColor})
             Assert.Equal(1S, Platform.My.Settings.Gradi_Set)
             frm.Cmbunit.SelectedIndex = 0
             frm.CmbLingua.SelectedIndex = 1

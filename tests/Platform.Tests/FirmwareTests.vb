@@ -133,6 +133,40 @@ Public Class FirmwareTests
     End Sub
 
     <Fact>
+    Public Sub BootloaderOnlyRouteWorksAfterARefusedPackage()
+        Using line As New DeviceLine
+            line.Start(DeviceLine.Dati("evominiser-rh.txt", "boot 1", "flash " & flash))
+            Forms.FrmPrincipale.Show()
+            Spcom.PortName = line.Port
+            Clic(Forms.FrmSelini.BtnEvominiSer)
+            Dim boot As FrmEvominiSerBoot = Forms.FrmEvominiSerBoot
+            Dim testi = Rispondi(
+                Sub()
+                    Using t As New Timer With {.Interval = 50}
+                        AddHandler t.Tick,
+                            Sub()
+                                If Not boot.Visible Then Return
+                                t.Stop()
+                                For Each pacchetto In {"EvominiSER_RTD.evp", "EvominiSER_I2C.evp"}
+                                    Scegli(boot.Btnloadsrec, DeviceLine.Radice("tests/Platform.Tests/Dati/" & pacchetto))
+                                    boot.Chkbootonly.Checked = False
+                                    boot.Chkbootonly.Checked = True
+                                    Clic(boot.Btnbootonly)
+                                Next
+                                Clic(boot.BtnAvvia)
+                                If boot.Visible Then boot.Close()
+                            End Sub
+                        t.Start()
+                        Clic(Forms.FrmEvominiSer.BtnAggusb_evmSer)
+                    End Using
+                End Sub, DialogResult.No, DialogResult.OK, DialogResult.Yes, DialogResult.OK, DialogResult.No, DialogResult.OK, DialogResult.Yes)
+            Assert.Equal(MexAggfwNo & "(EvominiSER_I2C) " & MexAggfwNo_1 & "(EvominiSER_RTD)", testi(3))
+            Assert.DoesNotContain(Mexmsgboxerrcom, testi)
+            Assert.Equal(Allbyte, File.ReadAllText(flash))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PackageWithABadCrcIsRefused()
         Using line As New DeviceLine
             Avvia(line, "evominiser-rtd.txt")
