@@ -154,6 +154,9 @@ Module ConfigFunction
                 .Txtmexemvx.Text = c(18)
             End With
         ElseIf device = "IcFlow" Then
+            ' As RefreshIcFlow: the duct's sizes before its type, whose change compares them with 50,
+            ' and CalcoliTeo once the fields it takes are set.
+            saltaComini = True
             With frmIcFlow
                 .CmbTipooutIcf.SelectedIndex = c(0)
                 .TxtzeroIcf.Text = c(1)
@@ -164,10 +167,12 @@ Module ConfigFunction
                 .TxtPfutenteIcf.Text = c(6)
                 .TxtBarIcf.Text = c(7)
                 .TxtKiIcf.Text = c(8)
-                .CmbCondottoIcf.SelectedIndex = c(9)
                 .TxtDiamHIcf.Text = c(10)
                 .TxtScabIcf.Text = c(11)
                 .TxtBaseIcf.Text = c(12)
+                .CmbCondottoIcf.SelectedIndex = c(9)
+                saltaComini = False
+                Call CalcoliTeo()
                 .TxtDiameqIcf.Text = c(13)
                 .TxtSezIcf.Text = c(14)
             End With

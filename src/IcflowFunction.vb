@@ -352,6 +352,9 @@ ERR:
     End Function
     Sub RefreshIcFlow()
         Dim y As Double
+        ' The fields are set with saltaComini, so their TextChanged skip CalcoliTeo, which runs
+        ' once when the fields it takes are all set (as in FrmIcFlow_Load).
+        saltaComini = True
 
         'firmware
         y = ((riscmd50(35) * &H100) + riscmd50(34))
@@ -417,6 +420,8 @@ ERR:
         'offset
         y = ((riscmd10(31) * &H100) + riscmd10(30))
         frmIcFlow.TxtOffsetIcf.Text = Format((y / 10000), "0" + sepstr + "0000")
+        saltaComini = False
+        Call CalcoliTeo()
 
         'Pf teorico
         y = ((riscmd50(13) * &H100) + riscmd50(12))

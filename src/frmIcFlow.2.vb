@@ -320,9 +320,11 @@ Partial Public Class frmIcFlow
         ElseIf retRead = 0 Then
             Icflowfunction.RefreshIcFlow()
             ' IcFlowLetto makes this a one-time step: the first successful read shows the sensor
-            ' panels and enables the online tab. Later reads only refresh the values.
+            ' panels, enables the online tab and ends StartIcflow, so the zero and full-scale
+            ' checks run from now on. Later reads only refresh the values.
             If IcFlowLetto = False Then
                 IcFlowLetto = True
+                StartIcflow = False
                 TabPageOnline.Enabled = True
                 BoxStrumenti.Visible = True
                 LblDiameqIcf.Visible = True

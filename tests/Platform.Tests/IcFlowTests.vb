@@ -250,4 +250,56 @@ Public Class IcFlowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AfterAReadAZeroAboveTheFullScaleIsRedAndRefused()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Clic(frm.BtnLeggi_Icf)
+                frm.TxtzeroIcf.Text = "300"
+                Assert.Equal(Drawing.Color.Red, frm.TxtzeroIcf.BackColor)
+                Dim risposte As Integer = r.Risposte
+                Clic(frm.BtnScrivi_Icf)
+                Assert.Equal(risposte + 1, r.Risposte)
+                Assert.Equal(Platform.MexRead_ok, Platform.My.MyProject.Forms.FrmPrincipale.ToolStripStatusLabel.Text)
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadRaisesNoMessageBox()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Dim risposte As Integer = r.Risposte
+                Clic(frm.BtnLeggi_Icf)
+                Assert.Equal(risposte, r.Risposte)
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedConfigurationOpensIntoAFormNeverRead()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Clic(frm.BtnLeggi_Icf)
+            End Using
+            Dim salvato As String = Platform.RecordConfigurazione("IcFlow")
+            Nuovo()
+            Dim file As String = Platform.pathwrite & "/ConfigEvoPlatform/IcFlow/IcFlow_4321.plt"
+            frm = Apri()
+            Dim risposte As Integer = r.Risposte
+            Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+            Assert.Equal(salvato, Platform.RecordConfigurazione("IcFlow"))
+            Assert.Equal(risposte, r.Risposte)
+            Nuovo()
+        End Using
+    End Sub
+
 End Class
