@@ -176,8 +176,10 @@ Partial Public Class frmIcFlow
             ' With Option Strict Off, the text is converted to a number for this comparison, so
             ' the box must hold a number. Sizes below 50 are raised to 50.
             If TxtDiamHIcf.Text < 50 Then TxtDiamHIcf.Text = "50"
-            ' A circular duct has no base, so the base is forced to 0 and hidden.
+            ' A circular duct has no base, so the base is forced to 0, hidden and never red (a 0
+            ' set while the duct was rectangular may have turned it red).
             TxtBaseIcf.Text = "0"
+            TxtBaseIcf.BackColor = Color.White
             LblBaseIcf.Visible = False
             TxtBaseIcf.Visible = False
             LblunitBaseIcf.Visible = False

@@ -269,6 +269,22 @@ Public Class IcFlowTests
     End Sub
 
     <Fact>
+    Public Sub ReadOfARoundDuctIntoARectangularOneLeavesNoHiddenRedBase()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Clic(frm.BtnLeggi_Icf)
+                frm.CmbCondottoIcf.SelectedIndex = 1
+                Clic(frm.BtnLeggi_Icf)
+                Assert.Equal(0, frm.CmbCondottoIcf.SelectedIndex)
+                Assert.Equal(Drawing.Color.White, frm.TxtBaseIcf.BackColor)
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadRaisesNoMessageBox()
         Using r As New Risponditore
             Dim frm = Apri()
