@@ -39,6 +39,10 @@ Public Class FrmPrincipale
     'Nuovo: chiude il dispositivo aperto e ripropone la selezione iniziale
     Private Sub NuovoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripMenuItem.Click
         Newtamplate = True
+        Newproject = False
+        FileConfig = ""
+        SaveToolStripMenuItem.Enabled = False
+        PortaDiComunicazioneToolStripMenuItem.Visible = True
         For Each child As Form In Me.MdiChildren
             If child IsNot FrmSelini Then child.Close()
         Next

@@ -29,6 +29,7 @@ Public Class ConfigTests
             line.Start(DeviceLine.Dati("evominiser-rtd.txt", "holding 51 1", "address 1"))
             Forms.FrmPrincipale.Show()
             Spcom.PortName = line.Port
+            Platform.My.Settings.URLServizioFW = "http://127.0.0.1:9/"
             Clic(Forms.FrmSelini.BtnEvominiSer)
             Dim frm = Forms.FrmEvominiSer
             Rispondi(Sub() Clic(frm.BtnLeggi_evmser))
@@ -54,6 +55,21 @@ Public Class ConfigTests
                                 frm.RBtn_CorrErrSist.Checked = True
                             End Sub)
         Assert.True(Opencofig)
+    End Sub
+
+    <Fact>
+    Public Sub NuovoOpensTheNextDeviceAsAtStart()
+        Forms.FrmPrincipale.Show()
+        ' An earlier M12TX form's correction (CorrezioAttiva) may ask about the resistance
+        Rispondi(Sub() Clic(Forms.FrmSelini.BtnM12TXNuovo))
+        FileConfig = File
+        Forms.FrmPrincipale.SaveToolStripMenuItem.Enabled = True
+        Forms.FrmPrincipale.NuovoToolStripMenuItem.PerformClick()
+        Clic(Forms.FrmSelini.BtnM12TXLeggi)
+        Assert.False(Newproject)
+        Assert.True(Forms.FrmPrincipale.PortaDiComunicazioneToolStripMenuItem.Available)
+        Assert.False(Forms.FrmPrincipale.SaveToolStripMenuItem.Enabled)
+        Assert.Equal("", FileConfig)
     End Sub
 
     <Fact>
