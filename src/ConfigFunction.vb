@@ -50,7 +50,10 @@ Module ConfigFunction
         Try
             Dim testo As String = EncryptDecrypt(IO.File.ReadAllLines(file)(0), "CONFIG_ENCRYPTION_KEY", False)
             Dim record As String = Left(testo, testo.LastIndexOf(";") + 1)
-            Dim tst() As Byte = record.Select(Function(c) CByte(Asc(c))).ToArray()
+            Dim tst(Len(record) - 1) As Byte
+            For i As Integer = 0 To Len(record) - 1
+                tst(i) = CByte(Asc(record(i)))
+            Next
             Crc32.ComputeChecksum(tst)
             If Not record.StartsWith("Config " & device & ";") Or Mid(testo, Len(record) + 1) <> crcstring Then Return Nothing
             Return Split(Mid(record, Len("Config " & device & ";") + 1), ";")
@@ -91,12 +94,16 @@ Module ConfigFunction
             With FrmEvominiX
                 campi.AddRange({ .CmbSensortype.SelectedIndex, .CmbSensorwire.SelectedIndex, .TxtRes.Text, .TxtRescav.Text,
                                 .cmbfilter.SelectedIndex, .checkOutinv.Checked, .txtLlimit.Text, .txtHlimit.Text, .TxtSensorbreak.Text,
-                                .TxtSensorsc.Text, If(.RBtn_CorrErrSens.Checked, 1, If(.RBtn_CorrErrSist.Checked, 2, 0)),
+                                .TxtSensorsc.Text, CorrezioneEvmX(),
                                 .TxtCorrErr_TrefH.Text, .TxtCorrErr_TH.Text, .TxtCorrErr_TrefL.Text, .TxtCorrErr_TL.Text,
                                 .Txtetichetta.Text, .Txtrifutente.Text, .TxtDesc.Text, .Txtmexemvx.Text})
             End With
         End If
-        Return "Config " & device & ";" & String.Concat(campi.Select(Function(c) c & ";"))
+        Dim record As String = "Config " & device & ";"
+        For Each campo As String In campi
+            record &= campo & ";"
+        Next
+        Return record
     End Function
 
     ''' <summary>Fills the device form with the fields of a record, in the order RecordConfigurazione takes them.</summary>

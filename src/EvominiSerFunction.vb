@@ -33,7 +33,10 @@ Module EvominiSerFunction
             Do
                 If Spcom.BytesToRead > 0 Then
                     Dim buf(Spcom.BytesToRead - 1) As Byte
-                    reply.AddRange(buf.Take(Spcom.Read(buf, 0, buf.Length)))
+                    Dim letti As Integer = Spcom.Read(buf, 0, buf.Length)
+                    For i As Integer = 0 To letti - 1
+                        reply.Add(buf(i))
+                    Next
                     ultimo = sw.ElapsedMilliseconds
                 ElseIf reply.Count = 0 And sw.ElapsedMilliseconds > n * 10 + m Then
                     Exit Do
@@ -55,7 +58,11 @@ Module EvominiSerFunction
             DeviceTypeboot = CStr(reply(0))
             BootVers = reply(1)
         End If
-        Return String.Concat(reply.Select(Function(b) b.ToString("X2")))
+        Dim testo As String = ""
+        For Each b As Byte In reply
+            testo &= b.ToString("X2")
+        Next
+        Return testo
     End Function
 
     ''' <summary>
@@ -92,9 +99,15 @@ Module EvominiSerFunction
                                       .Lblcompatibilitaevmser, .Txtcompatibilitaevmser}
                 c.Visible = rh
             Next
-            .BtnCompatibility.BackColor = If(EvmSercompatibility = 1, Color.LimeGreen, Color.LightGray)
-            .Txtcompatibilitaevmser.Text = If(EvmSercompatibility = 1, "ON", "OFF")
-            .LblComp.Text = If(EvmSercompatibility = 1, MexCompatibility, MexCompatibilityOFF)
+            If EvmSercompatibility = 1 Then
+                .BtnCompatibility.BackColor = Color.LimeGreen
+                .Txtcompatibilitaevmser.Text = "ON"
+                .LblComp.Text = MexCompatibility
+            Else
+                .BtnCompatibility.BackColor = Color.LightGray
+                .Txtcompatibilitaevmser.Text = "OFF"
+                .LblComp.Text = MexCompatibilityOFF
+            End If
             .TxttempoLavoroevmXser.Visible = Not (rh And EvmSercompatibility = 1)
             .LblTlavoroevmser.Visible = Not (rh And EvmSercompatibility = 1)
             .Lblfam.Text = "RTD"
@@ -112,9 +125,14 @@ Module EvominiSerFunction
         End With
     End Sub
 
+    ''' <summary>The text of Lingua: en for 1 (English), else it (Italian).</summary>
+    Private Function t(ByVal it As String, ByVal en As String) As String
+        If Lingua = 1 Then Return en
+        Return it
+    End Function
+
     ''' <summary>The texts of FrmEvominiSer and the messages for Lingua (0 Italian, 1 English).</summary>
     Sub Translateevominiser()
-        Dim t As Func(Of String, String, String) = Function(it, en) If(Lingua = 1, en, it)
         With FrmEvominiSer
             .TabPageCom.Text = t("Comunicazione", "Communication")
             .TabPageInfo.Text = t("Informazioni", "Information")
@@ -268,7 +286,11 @@ Module EvominiSerFunction
         OutErMb = ModbusFunction.GestioneErMb(3)
         If OutErMb <> 0 Then ErrMb = False : Return "Err.mb: " & OutErMb
         With FrmEvominiSer
-            .TxtnomeevmXser.Text = String.Concat(messaggio.Skip(3).Take(4).Where(Function(b) b > 0 And b < 255).Select(Function(b) Chr(b)))
+            Dim nome As String = ""
+            For i As Integer = 3 To 6
+                If messaggio(i) > 0 And messaggio(i) < 255 Then nome &= Chr(messaggio(i))
+            Next
+            .TxtnomeevmXser.Text = nome
             .Txtwatchdog.Value = Math.Min(Registro(2) \ 2, .Txtwatchdog.Maximum)
             Vswevmser = Versione(Registro(3))
             .TxtvSWevmXser.Text = Vswevmser
@@ -289,11 +311,21 @@ Module EvominiSerFunction
             If OutErMb <> 0 Then ErrMb = False : Return "Err.mb: " & OutErMb
             FastStart = (messaggio(3) And 1) <> 0
             If Lingua = 0 Then
-                .BtnFastStart.Text = If(FastStart, "Disattiva", "Attiva")
-                .LblFaststart.Text = If(FastStart, "Avvio veloce attivo", "Avvio veloce disabilitato")
+                If FastStart Then
+                    .BtnFastStart.Text = "Disattiva"
+                    .LblFaststart.Text = "Avvio veloce attivo"
+                Else
+                    .BtnFastStart.Text = "Attiva"
+                    .LblFaststart.Text = "Avvio veloce disabilitato"
+                End If
             ElseIf Lingua = 1 Then
-                .BtnFastStart.Text = If(FastStart, "Deactivate", "Activate")
-                .LblFaststart.Text = If(FastStart, "Fast start enabled", "Fast start disabled")
+                If FastStart Then
+                    .BtnFastStart.Text = "Deactivate"
+                    .LblFaststart.Text = "Fast start enabled"
+                Else
+                    .BtnFastStart.Text = "Activate"
+                    .LblFaststart.Text = "Fast start disabled"
+                End If
             End If
             .BtnFastStart.Visible = True
             .LblFaststart.Visible = True
@@ -323,8 +355,16 @@ Module EvominiSerFunction
             chk.Checked = WatchEventState
             .Chkwatch = chk
             .Chkpwon.Checked = PwUpState
-            .CmbledTXRX.SelectedIndex = If(TxRxLedState, 1, 0)
-            .CmbledPWRon.SelectedIndex = If(PwrLedState, 1, 0)
+            If TxRxLedState Then
+                .CmbledTXRX.SelectedIndex = 1
+            Else
+                .CmbledTXRX.SelectedIndex = 0
+            End If
+            If PwrLedState Then
+                .CmbledPWRon.SelectedIndex = 1
+            Else
+                .CmbledPWRon.SelectedIndex = 0
+            End If
         End With
         Errfunz = False
     End Sub
@@ -397,7 +437,14 @@ Module EvominiSerFunction
     Function CheckVersFWomega(ByVal deviceName As String) As UInt16
         Try
             versionInfofw = JsonConvert.DeserializeObject(Of List(Of FirmwareVersionItem))(System.Text.Encoding.UTF8.GetString(Scarica(URLJsonFW)))
-            resultcheckfw = versionInfofw.FirstOrDefault(Function(v) v.DeviceName = deviceName)
+            Dim trovato As FirmwareVersionItem = Nothing
+            For Each v As FirmwareVersionItem In versionInfofw
+                If v.DeviceName = deviceName Then
+                    trovato = v
+                    Exit For
+                End If
+            Next
+            resultcheckfw = trovato
             If resultcheckfw Is Nothing Then Return 0
             If Val(Replace(resultcheckfw.Version, ".", "")) > Val(Vfw) Then Return 1
         Catch
@@ -459,7 +506,8 @@ Module EvominiSerFunction
 
     ''' <summary>Signed tenths of °C shown in the unit of Gradi.</summary>
     Private Function Temperatura(ByVal registro As Integer) As String
-        Dim t As Double = Math.Round(If(registro > 32767, registro - 65536, registro) / 10, 1)
+        If registro > 32767 Then registro -= 65536
+        Dim t As Double = Math.Round(registro / 10, 1)
         If Gradi = CheckGradi.Fahrenheit Then t = t * 1.8 + 32
         If Gradi = CheckGradi.Kelvin Then t += 273.15
         Return Format(t, "0.0")
@@ -526,7 +574,8 @@ Module EvominiSerFunction
                         Errincorso(bit) = True
                     End If
                 Next
-                If outrw <> 0 And Not Errincorso.Take(8).Contains(True) Then .Txtonlineersistema.Text = "- - -"
+                ' The loop leaves Errincorso(0..7) equal to outrw's bits 0..7: an error, none of them known
+                If outrw <> 0 And (outrw And &HFF) = 0 Then .Txtonlineersistema.Text = "- - -"
                 If Bloccata() Then
                     For Each l As Label In {.LblOnlineTemp, .Lblonlinedwpoint, .LblonlineTMin, .LblonlineTMax}
                         l.Text = "- - -"

@@ -82,7 +82,9 @@ Module EvominiXFunction
             corpo &= campo & Chr(30)
         Next
         corpo &= Chr(3)
-        Dim risposta As String = TRASMETTIevmx(vbCr & "C220X" & corpo & SommaEvmX(corpo) & vbTab & vbLf, 2000, "evm", 200, 0, If(comando = CmdSimulazione, Chr(255), vbCr))
+        Dim terminatore As String = vbCr
+        If comando = CmdSimulazione Then terminatore = Chr(255)
+        Dim risposta As String = TRASMETTIevmx(vbCr & "C220X" & corpo & SommaEvmX(corpo) & vbTab & vbLf, 2000, "evm", 200, 0, terminatore)
         ErrGestione = False
         If Errfunz Then Return Nothing
         Dim letti() As String = Split(risposta, Chr(30))
@@ -125,15 +127,27 @@ Module EvominiXFunction
         Return HexEvmX(CLng(Math.Round(t * 1000)))
     End Function
 
+    ''' <summary>The correction mode FrmEvominiX shows: 0 none, 1 sensor error, 2 system error.</summary>
+    Function CorrezioneEvmX() As Integer
+        If FrmEvominiX.RBtn_CorrErrSens.Checked Then
+            Return 1
+        ElseIf FrmEvominiX.RBtn_CorrErrSist.Checked Then
+            Return 2
+        End If
+        Return 0
+    End Function
+
     ''' <summary>The configuration the form holds, as the device's fields (lock limits aside).</summary>
     Function ConfigDaForm() As Dictionary(Of String, String)
         With FrmEvominiX
-            Dim correzione As Integer = If(.RBtn_CorrErrSens.Checked, 1, If(.RBtn_CorrErrSist.Checked, 2, 0))
+            Dim correzione As Integer = CorrezioneEvmX()
+            Dim uscita As Integer = 0
+            If .checkOutinv.Checked Then uscita = 1
             Return New Dictionary(Of String, String) From {
                 {"sensore", HexEvmX(.CmbSensortype.SelectedIndex)}, {"fili", HexEvmX(.CmbSensorwire.SelectedIndex + 2)},
                 {"r0", HexEvmX(CLng(Math.Round(CDbl(.TxtRes.Text) * 1000)))},
                 {"rcavo", HexEvmX(CLng(Math.Round(CDbl(.TxtRescav.Text) * 1000)))},
-                {"filtro", HexEvmX(.cmbfilter.SelectedIndex)}, {"uscita", HexEvmX(If(.checkOutinv.Checked, 1, 0))},
+                {"filtro", HexEvmX(.cmbfilter.SelectedIndex)}, {"uscita", HexEvmX(uscita)},
                 {"limitel", MilliKEvmX(.txtLlimit.Text)}, {"limiteh", MilliKEvmX(.txtHlimit.Text)},
                 {"rottura", HexEvmX(CLng(.TxtSensorbreak.Text))}, {"corto", HexEvmX(CLng(.TxtSensorsc.Text))},
                 {"correzione", HexEvmX(correzione)},
@@ -148,6 +162,21 @@ Module EvominiXFunction
             Return New Dictionary(Of String, String) From {{"etichetta", .Txtetichetta.Text}, {"rifutente", .Txtrifutente.Text},
                 {"descrizione", .TxtDesc.Text}, {"messaggio", .Txtmexemvx.Text}, {"data", .Txtdataconfig.Text}}
         End With
+    End Function
+
+    ''' <summary>The values of valori for the fields of nomi it holds, in the order of nomi.</summary>
+    Function CampiEvmX(ByVal nomi() As String, ByVal valori As Dictionary(Of String, String)) As String()
+        Dim campi As New List(Of String)
+        For Each nome As String In nomi
+            If valori.ContainsKey(nome) Then campi.Add(valori(nome))
+        Next
+        Return campi.ToArray()
+    End Function
+
+    ''' <summary>The error of the last command: the answer's (ErrGestionemex) or "Timeout".</summary>
+    Function ErroreEvmX() As String
+        If ErrGestione Then Return ErrGestionemex
+        Return "Timeout"
     End Function
 
     ''' <summary>
@@ -179,7 +208,9 @@ Module EvominiXFunction
                         scritti.Add(campo.Key, campo.Value)
                     Next
                     For Each campo In scritti
-                        If campo.Value <> If(conf.ContainsKey(campo.Key), conf, info)(campo.Key) Then
+                        Dim letti As Dictionary(Of String, String) = info
+                        If conf.ContainsKey(campo.Key) Then letti = conf
+                        If campo.Value <> letti(campo.Key) Then
                             Errfunz = True
                             ErrGestione = True
                             ErrGestionemex = "Check KO: " & campo.Key
@@ -194,8 +225,13 @@ Module EvominiXFunction
                     .TxtRescav.Text = Format(Convert.ToInt32(conf("rcavo"), 16) / 1000, "0.000")
                     .cmbfilter.SelectedIndex = Convert.ToInt32(conf("filtro"), 16)
                     .checkOutinv.Checked = conf("uscita") = "01"
-                    .txtLoutinv.Text = If(.checkOutinv.Checked, "20", "4")
-                    .txtHoutinv.Text = If(.checkOutinv.Checked, "4", "20")
+                    If .checkOutinv.Checked Then
+                        .txtLoutinv.Text = "20"
+                        .txtHoutinv.Text = "4"
+                    Else
+                        .txtLoutinv.Text = "4"
+                        .txtHoutinv.Text = "20"
+                    End If
                     'i lock prima dei limiti: i controlli dei limiti li confrontano
                     .TxtLlimitlock.Text = GradiEvmX(conf("lockl"))
                     .TxtHlimitlock.Text = GradiEvmX(conf("lockh"))
@@ -255,18 +291,22 @@ Module EvominiXFunction
         Dim campi As New List(Of String)
         Try
             Dim conf As Dictionary(Of String, String) = ConfigDaForm()
-            campi.AddRange(CampiConfig.Where(Function(c) conf.ContainsKey(c)).Select(Function(c) conf(c)))
+            campi.AddRange(CampiEvmX(CampiConfig, conf))
         Catch ex As Exception
             Errfunz = True
             ErrGestione = True
             ErrGestionemex = ex.Message
             Exit Sub
         End Try
-        campi.Add(If(WriteOutRange, "01", "00"))
+        If WriteOutRange Then
+            campi.Add("01")
+        Else
+            campi.Add("00")
+        End If
         If RichiestaEvmX(CmdScriviConfig, {}, campi.ToArray()) Is Nothing Then Exit Sub
         FrmEvominiX.Txtdataconfig.Text = Format(Now, "ddMMyyyy")
         Dim info As Dictionary(Of String, String) = InfoDaForm()
-        RichiestaEvmX(CmdScriviInfo, {}, CampiInfo.Where(Function(c) info.ContainsKey(c)).Select(Function(c) info(c)).ToArray())
+        RichiestaEvmX(CmdScriviInfo, {}, CampiEvmX(CampiInfo, info))
     End Sub
 
     ''' <summary>The monitor: temperature in the Gradi unit, loop current (mA) and device status.</summary>
@@ -276,7 +316,7 @@ Module EvominiXFunction
             If valori Is Nothing Then
                 .TxtTemponline.Text = ""
                 .Txtlooponline.Text = ""
-                .Txtstato.Text = If(ErrGestione, ErrGestionemex, "Timeout")
+                .Txtstato.Text = ErroreEvmX()
                 Exit Sub
             End If
             .TxtTemponline.Text = GradiEvmX(valori("temperatura"))
@@ -308,7 +348,7 @@ Module EvominiXFunction
         Dim campi As New List(Of String) From {stato}
         If stato = "01" Then campi.Add(HexEvmX(CLng(Math.Round(CDbl(FrmEvominiX.TxtSimcorrente.Text) * 1000))))
         If RichiestaEvmX(CmdSimulazione, {}, campi.ToArray()) Is Nothing Then
-            FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko & " - " & If(ErrGestione, ErrGestionemex, "Timeout")
+            FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko & " - " & ErroreEvmX()
             MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
         Else
             FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ok
@@ -370,7 +410,11 @@ Module EvominiXFunction
                 .Lblloopcorrente.Text = "Loop corrente:"
                 .Lblstatomon.Text = "Stato:"
                 .LblTemponline.Text = "Temperatura:"
-                .BtnReadTevmX.Text = If(.Tmrmonit.Enabled, "Fine lettura", "Inizio lettura")
+                If .Tmrmonit.Enabled Then
+                    .BtnReadTevmX.Text = "Fine lettura"
+                Else
+                    .BtnReadTevmX.Text = "Inizio lettura"
+                End If
                 .TabPage6_Info.Text = "Informazioni"
                 .Grbinfodevice.Text = "Info Dispositivo"
                 .Lblcambiconfig.Text = "Cambi di configurazione:"
@@ -464,7 +508,11 @@ Module EvominiXFunction
                 .Lblloopcorrente.Text = "Loop current:"
                 .Lblstatomon.Text = "Status:"
                 .LblTemponline.Text = "Temperature:"
-                .BtnReadTevmX.Text = If(.Tmrmonit.Enabled, "Stop reading", "Start reading")
+                If .Tmrmonit.Enabled Then
+                    .BtnReadTevmX.Text = "Stop reading"
+                Else
+                    .BtnReadTevmX.Text = "Start reading"
+                End If
                 .TabPage6_Info.Text = "Information"
                 .Grbinfodevice.Text = "Device info"
                 .Lblcambiconfig.Text = "Configuration changes:"

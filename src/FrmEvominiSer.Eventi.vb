@@ -1,7 +1,15 @@
 Partial Public Class FrmEvominiSer
     Inherits System.Windows.Forms.Form
 
-    Private Sub CmbSelezione_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbSensortype_evmser.KeyPress, CmbSensorwire_evmser.KeyPress, Cmbfilter_evmser.KeyPress
+    Private Sub CmbSensortype_evmser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbSensortype_evmser.KeyPress
+        e.KeyChar = Chr(0)
+    End Sub
+
+    Private Sub CmbSensorwire_evmser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbSensorwire_evmser.KeyPress
+        e.KeyChar = Chr(0)
+    End Sub
+
+    Private Sub Cmbfilter_evmser_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Cmbfilter_evmser.KeyPress
         e.KeyChar = Chr(0)
     End Sub
 
@@ -42,9 +50,14 @@ Partial Public Class FrmEvominiSer
             Exit Sub
         End If
         Try
-            Dim nominale As Double = If(CmbSensortype_evmser.SelectedIndex = 1, 1000, 100)
+            Dim nominale As Double = 100
+            If CmbSensortype_evmser.SelectedIndex = 1 Then nominale = 1000
             Dim res As Double = CDbl(TxtRes_evmser.Text)
-            TxtRes_evmser.BackColor = If(Math.Abs(res - nominale) > 1, Color.Red, Color.White)
+            If Math.Abs(res - nominale) > 1 Then
+                TxtRes_evmser.BackColor = Color.Red
+            Else
+                TxtRes_evmser.BackColor = Color.White
+            End If
             Imgres_evmser.Visible = res <> nominale
             LblResmark_evmser.Visible = res <> nominale
         Catch
@@ -58,9 +71,20 @@ Partial Public Class FrmEvominiSer
         e.KeyChar = Chr(KeyCode)
     End Sub
 
+    Private Sub RBtn_Nocorr_evmser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBtn_Nocorr_evmser.CheckedChanged
+        If RBtn_Nocorr_evmser.Checked Then Correzione(sender, e)
+    End Sub
+
+    Private Sub RBtn_CorrErrSens_evmser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBtn_CorrErrSens_evmser.CheckedChanged
+        If RBtn_CorrErrSens_evmser.Checked Then Correzione(sender, e)
+    End Sub
+
+    Private Sub RBtn_CorrErrSist_evmser_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBtn_CorrErrSist_evmser.CheckedChanged
+        If RBtn_CorrErrSist_evmser.Checked Then Correzione(sender, e)
+    End Sub
+
     ''' <summary>The correction mode: 0 none, 1 sensor error, 2 system error (3, offset, has its own handler).</summary>
-    Private Sub RBtnCorrezione_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBtn_Nocorr_evmser.CheckedChanged, RBtn_CorrErrSens_evmser.CheckedChanged, RBtn_CorrErrSist_evmser.CheckedChanged
-        If Not CType(sender, RadioButton).Checked Then Exit Sub
+    Private Sub Correzione(ByVal sender As System.Object, ByVal e As System.EventArgs)
         TxtBiasTevmserRTD.Visible = False
         Lbl1.Visible = False
         Grb_Correrr_evmser.Enabled = Not RBtn_Nocorr_evmser.Checked
@@ -70,7 +94,11 @@ Partial Public Class FrmEvominiSer
                 t.BackColor = Color.White
             Next
         Else
-            CorrectionTypeRTD = If(RBtn_CorrErrSens_evmser.Checked, 1, 2)
+            If RBtn_CorrErrSens_evmser.Checked Then
+                CorrectionTypeRTD = 1
+            Else
+                CorrectionTypeRTD = 2
+            End If
             TxtCorrErr_TrefH_evmser_TextChanged(sender, e)
             TxtCorrErr_TrefL_evmser_TextChanged(sender, e)
             TxtCorrErr_TH_evmser_TextChanged(sender, e)
@@ -88,7 +116,9 @@ Partial Public Class FrmEvominiSer
             writebiaslux = True
             Tempwritebiaslux = DateTime.Now
         Else
-            ValbiasTemp = CInt(If(Gradi = 1, TxtBiasTempevmser.Value / 1.8, TxtBiasTempevmser.Value) * 10)
+            Dim bias As Double = TxtBiasTempevmser.Value
+            If Gradi = 1 Then bias = bias / 1.8
+            ValbiasTemp = CInt(bias * 10)
             writebiasT = True
             TempwritebiasT = DateTime.Now
         End If
@@ -108,8 +138,48 @@ Partial Public Class FrmEvominiSer
     End Sub
 
     ''' <summary>A scale label of the lux offset moves the slider to its value.</summary>
-    Private Sub LblScala_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm100.Click, Lblm200.Click, Lblm300.Click, Lblm400.Click, Lblm500.Click, Lblzero.Click, Lblp100.Click, Lblp200.Click, Lblp300.Click, Lblp400.Click, Lblp500.Click
-        TrackBarsens3.Value = CInt(CType(sender, Label).Text)
+    Private Sub Lblm100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm100.Click
+        TrackBarsens3.Value = CInt(Lblm100.Text)
+    End Sub
+
+    Private Sub Lblm200_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm200.Click
+        TrackBarsens3.Value = CInt(Lblm200.Text)
+    End Sub
+
+    Private Sub Lblm300_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm300.Click
+        TrackBarsens3.Value = CInt(Lblm300.Text)
+    End Sub
+
+    Private Sub Lblm400_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm400.Click
+        TrackBarsens3.Value = CInt(Lblm400.Text)
+    End Sub
+
+    Private Sub Lblm500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblm500.Click
+        TrackBarsens3.Value = CInt(Lblm500.Text)
+    End Sub
+
+    Private Sub Lblzero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblzero.Click
+        TrackBarsens3.Value = CInt(Lblzero.Text)
+    End Sub
+
+    Private Sub Lblp100_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblp100.Click
+        TrackBarsens3.Value = CInt(Lblp100.Text)
+    End Sub
+
+    Private Sub Lblp200_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblp200.Click
+        TrackBarsens3.Value = CInt(Lblp200.Text)
+    End Sub
+
+    Private Sub Lblp300_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblp300.Click
+        TrackBarsens3.Value = CInt(Lblp300.Text)
+    End Sub
+
+    Private Sub Lblp400_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblp400.Click
+        TrackBarsens3.Value = CInt(Lblp400.Text)
+    End Sub
+
+    Private Sub Lblp500_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lblp500.Click
+        TrackBarsens3.Value = CInt(Lblp500.Text)
     End Sub
 
     ''' <summary>After a reset the device is read again with the reset settings.</summary>

@@ -52,7 +52,10 @@ Public Class FrmPrincipale
 
     'Il dispositivo aperto dentro la finestra principale
     Private Function DispositivoAperto() As String
-        Return Dispositivo(MdiChildren.FirstOrDefault(Function(f) f.Visible AndAlso f IsNot FrmSelini))
+        For Each f As Form In MdiChildren
+            If f.Visible AndAlso f IsNot FrmSelini Then Return Dispositivo(f)
+        Next
+        Return ""
     End Function
 
     'Salva con nome: la configurazione del dispositivo aperto in un file .plt scelto

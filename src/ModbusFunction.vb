@@ -20,7 +20,11 @@ Module ModbusFunction
     End Sub
 
     Public Sub Modbus_Write_Single_Coil(ByRef messaggio() As Byte, ByVal address As Byte, ByVal coil As UInt16, ByVal value As Object, ByVal label As String)
-        Richiesta(messaggio, address, 5, coil, If(CBool(value), &HFF00, 0))
+        If CBool(value) Then
+            Richiesta(messaggio, address, 5, coil, &HFF00)
+        Else
+            Richiesta(messaggio, address, 5, coil, 0)
+        End If
     End Sub
 
     Public Sub Modbus_Write_Single_Register(ByRef messaggio() As Byte, ByVal address As Byte, ByVal register As UInt16, ByVal value As Integer, ByVal label As String)
@@ -52,7 +56,11 @@ Module ModbusFunction
         For i As Integer = 0 To n - 1
             crc = crc Xor frame(i)
             For bit As Integer = 1 To 8
-                crc = If((crc And 1) <> 0, (crc >> 1) Xor &HA001, crc >> 1)
+                If (crc And 1) <> 0 Then
+                    crc = (crc >> 1) Xor &HA001
+                Else
+                    crc = crc >> 1
+                End If
             Next
         Next
         Return CUShort(crc)
@@ -94,7 +102,13 @@ Module ModbusFunction
                 Exit Sub
             End Try
             If n >= 2 AndAlso (messaggio(1) And &H80) = 0 Then
-                attesi = If(fc <= 4, If(n >= 3, 5 + messaggio(2), 5), 8)
+                If fc > 4 Then
+                    attesi = 8
+                ElseIf n >= 3 Then
+                    attesi = 5 + messaggio(2)
+                Else
+                    attesi = 5
+                End If
             End If
             If n < attesi Then
                 Application.DoEvents()
