@@ -39,6 +39,11 @@ Public Class FrmPrincipale
     'Nuovo: chiude il dispositivo aperto e ripropone la selezione iniziale
     Private Sub NuovoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NuovoToolStripMenuItem.Click
         Newtamplate = True
+        Newproject = False
+        CorrezioAttiva = False
+        FileConfig = ""
+        SaveToolStripMenuItem.Enabled = False
+        PortaDiComunicazioneToolStripMenuItem.Visible = True
         For Each child As Form In Me.MdiChildren
             If child IsNot FrmSelini Then child.Close()
         Next
@@ -48,7 +53,10 @@ Public Class FrmPrincipale
 
     'Il dispositivo aperto dentro la finestra principale
     Private Function DispositivoAperto() As String
-        Return Dispositivo(MdiChildren.FirstOrDefault(Function(f) f.Visible AndAlso f IsNot FrmSelini))
+        For Each f As Form In MdiChildren
+            If f.Visible AndAlso f IsNot FrmSelini Then Return Dispositivo(f)
+        Next
+        Return ""
     End Function
 
     'Salva con nome: la configurazione del dispositivo aperto in un file .plt scelto
