@@ -509,10 +509,15 @@ Module EvominiSerFunction
         Return messaggio(3 + 2 * i) * 256 + messaggio(4 + 2 * i)
     End Function
 
+    ''' <summary>A register as a signed 16-bit value.</summary>
+    Private Function Segnato(ByVal registro As Integer) As Integer
+        If registro > 32767 Then Return registro - 65536
+        Return registro
+    End Function
+
     ''' <summary>Signed tenths of °C shown in the unit of Gradi.</summary>
     Private Function Temperatura(ByVal registro As Integer) As String
-        If registro > 32767 Then registro -= 65536
-        Dim t As Double = Math.Round(registro / 10, 1)
+        Dim t As Double = Math.Round(Segnato(registro) / 10, 1)
         If Gradi = CheckGradi.Fahrenheit Then t = t * 1.8 + 32
         If Gradi = CheckGradi.Kelvin Then t += 273.15
         Return Format(t, "0.0")
@@ -539,14 +544,11 @@ Module EvominiSerFunction
                 Else
                     Modbus_Read_Holding_Register(messaggio, add, Sensore.TempBias, 2, "lettura bias")
                     If ModbusFunction.GestioneErMb(3) = 0 Then
-                        Dim bias As Integer = Registro(0)
-                        If bias > 32767 Then bias -= 65536
                         ' The offset is a difference of temperatures: ×9/5 in °F, the same in K.
-                        If Not writebiasT And Gradi = CheckGradi.Fahrenheit Then .TxtBiasTempevmser.Value = bias / 10 * 9 / 5
-                        If Not writebiasT And Gradi <> CheckGradi.Fahrenheit Then .TxtBiasTempevmser.Value = bias / 10
-                        bias = Registro(1)
-                        If bias > 32767 Then bias -= 65536
-                        If Senstype = 1 And Not writebiasUR Then .TxtBiasURevmser.Value = bias / 10
+                        Dim bias As Double = Segnato(Registro(0)) / 10
+                        If Gradi = CheckGradi.Fahrenheit Then bias = bias * 9 / 5
+                        If Not writebiasT Then .TxtBiasTempevmser.Value = bias
+                        If Senstype = 1 And Not writebiasUR Then .TxtBiasURevmser.Value = Segnato(Registro(1)) / 10
                     End If
                 End If
             End With
