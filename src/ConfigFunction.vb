@@ -162,7 +162,8 @@ Module ConfigFunction
             End With
         ElseIf device = "IcFlow" Then
             ' As RefreshIcFlow: the duct's sizes before its type, whose change compares them with 50,
-            ' and CalcoliTeo once the fields it takes are set.
+            ' and CalcoliTeo once the fields it takes are set, then the zero and full scale checked
+            ' against the limits it sets.
             saltaComini = True
             With frmIcFlow
                 .CmbTipooutIcf.SelectedIndex = c(0)
@@ -180,6 +181,8 @@ Module ConfigFunction
                 .CmbCondottoIcf.SelectedIndex = c(9)
                 saltaComini = False
                 Call CalcoliTeo()
+                .TxtzeroIcf_TextChanged(Nothing, EventArgs.Empty)
+                .TxtFondoIcf_TextChanged(Nothing, EventArgs.Empty)
                 .TxtDiameqIcf.Text = c(13)
                 .TxtSezIcf.Text = c(14)
             End With

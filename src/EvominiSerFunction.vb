@@ -526,12 +526,12 @@ Module EvominiSerFunction
     ''' <summary>
     ''' The offsets the device holds into the Online tab while no write of theirs is pending, as
     ''' ReadvalueonlineRTD shows its own: holding 11 temperature and 12 RH in signed tenths of °C
-    ''' and %, for type 3 holding 7..8 the lux offset in signed hundredths. Set under saltaComini,
-    ''' so that no write of them is started; one outside the editor's range is not shown.
+    ''' and %, for type 3 holding 7..8 the lux offset in signed hundredths. Set under saltaComini
+    ''' once the answer is in, so that no write of them is started while a change made during the
+    ''' read still counts; one outside the editor's range is not shown.
     ''' </summary>
     Private Sub LeggiBias(ByVal add As Int16)
         Dim salta As Boolean = saltaComini
-        saltaComini = True
         Try
             With FrmEvominiSer
                 If Senstype = 3 Then
@@ -539,11 +539,13 @@ Module EvominiSerFunction
                     If Not writebiaslux And ModbusFunction.GestioneErMb(3) = 0 Then
                         Dim lux As Long = Registro(0) * 65536L + Registro(1)
                         If Registro(0) > 32767 Then lux -= 4294967296L
+                        saltaComini = True
                         .TxtBiasTempevmser.Value = lux / 100
                     End If
                 Else
                     Modbus_Read_Holding_Register(messaggio, add, Sensore.TempBias, 2, "lettura bias")
                     If ModbusFunction.GestioneErMb(3) = 0 Then
+                        saltaComini = True
                         ' The offset is a difference of temperatures: ×9/5 in °F, the same in K.
                         Dim bias As Double = Segnato(Registro(0)) / 10
                         If Gradi = CheckGradi.Fahrenheit Then bias = bias * 9 / 5

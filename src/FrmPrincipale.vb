@@ -43,6 +43,8 @@ Public Class FrmPrincipale
         CorrezioAttiva = False
         FileConfig = ""
         SaveToolStripMenuItem.Enabled = False
+        SaveAsToolStripMenuItem.Enabled = False
+        ApriConfigurazioneToolStripMenuItem.Enabled = False
         PortaDiComunicazioneToolStripMenuItem.Visible = True
         For Each child As Form In Me.MdiChildren
             If child IsNot FrmSelini Then child.Close()

@@ -353,7 +353,8 @@ ERR:
     Sub RefreshIcFlow()
         Dim y As Double
         ' The fields are set with saltaComini, so their TextChanged skip CalcoliTeo, which runs
-        ' once when the fields it takes are all set (as in FrmIcFlow_Load).
+        ' once when the fields it takes are all set (as in FrmIcFlow_Load); the zero and full
+        ' scale are then checked again against the limits it sets.
         saltaComini = True
 
         'firmware
@@ -422,6 +423,8 @@ ERR:
         frmIcFlow.TxtOffsetIcf.Text = Format((y / 10000), "0" + sepstr + "0000")
         saltaComini = False
         Call CalcoliTeo()
+        frmIcFlow.TxtzeroIcf_TextChanged(Nothing, EventArgs.Empty)
+        frmIcFlow.TxtFondoIcf_TextChanged(Nothing, EventArgs.Empty)
 
         'Pf teorico
         y = ((riscmd50(13) * &H100) + riscmd50(12))

@@ -368,7 +368,8 @@ Partial Public Class frmIcFlow
             End If
             Dim retWrite As UInt16
             ' If the device has not been read yet, it is read first and the same panels are shown
-            ' as after a read. A failed read stops here, before anything is written.
+            ' as after a read, and StartIcflow ends as there. A failed read stops here, before
+            ' anything is written.
             If IcFlowLetto = False Then
                 FrmPrincipale.ToolStripStatusLabel.Text = MexRead_incorso
                 FrmPrincipale.progbarcom.Visible = True
@@ -400,6 +401,7 @@ Partial Public Class frmIcFlow
                     Exit Sub
                 ElseIf retWrite = 0 Then
                     IcFlowLetto = True
+                    StartIcflow = False
                     TabPageOnline.Enabled = True
                     IcFlowLetto = True
                     TabPageOnline.Enabled = True

@@ -6,7 +6,7 @@ Imports System.Drawing
 Partial Public Class frmIcFlow
     Inherits System.Windows.Forms.Form
 
-    Private Sub TxtzeroIcf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtzeroIcf.TextChanged
+    Friend Sub TxtzeroIcf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtzeroIcf.TextChanged
         ' Validation is skipped while StartIcflow is set, so loading values does not colour
         ' fields.
         If StartIcflow = True Then Exit Sub
@@ -60,7 +60,7 @@ Partial Public Class frmIcFlow
     End Sub
 
 
-    Private Sub TxtFondoIcf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFondoIcf.TextChanged
+    Friend Sub TxtFondoIcf_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtFondoIcf.TextChanged
 
         If StartIcflow = True Then Exit Sub
 

@@ -64,6 +64,7 @@ Public Class ConfigTests
         FileConfig = File
         Forms.FrmPrincipale.SaveToolStripMenuItem.Enabled = True
         Forms.FrmPrincipale.NuovoToolStripMenuItem.PerformClick()
+        Assert.False(Forms.FrmPrincipale.SaveAsToolStripMenuItem.Enabled Or Forms.FrmPrincipale.ApriConfigurazioneToolStripMenuItem.Enabled)
         Clic(Forms.FrmSelini.BtnM12TXLeggi)
         Assert.False(Newproject)
         Assert.True(Forms.FrmPrincipale.PortaDiComunicazioneToolStripMenuItem.Available)

@@ -189,6 +189,31 @@ Public Class EvominiSerTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A click on the offset while the reading waits for the device's offsets: the click is posted
+    ''' when the temperature is shown, so it runs in the wait of the offset read that follows.
+    ''' </summary>
+    <Fact>
+    Public Sub AnOffsetChangedWhileTheOffsetsAreReadIsWritten()
+        Using line As New DeviceLine
+            line.Start(DeviceLine.Dati("evominiser-rh.txt", "holding 11 50"))
+            Dim frm = Letto(line)
+            Dim spinta As EventHandler = Nothing
+            spinta = Sub()
+                         RemoveHandler frm.LblOnlineTemp.TextChanged, spinta
+                         frm.BeginInvoke(New MethodInvoker(AddressOf frm.TxtBiasTempevmser.UpButton))
+                     End Sub
+            frm.LblOnlineTemp.Text = ""
+            AddHandler frm.LblOnlineTemp.TextChanged, spinta
+            Clic(frm.BtnReadT)
+            Attendi(600)
+            TempwritebiasT = Now.AddSeconds(-6)
+            Attendi(600)
+            Clic(frm.Btnstopread)
+            Assert.Equal(1, Registri(1, 11, 1)(0))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub WriteGoesThroughAfterAUnitRoundTripAndWithAPt1000InItsRange()
         Using line As New DeviceLine

@@ -269,6 +269,61 @@ Public Class IcFlowTests
     End Sub
 
     <Fact>
+    Public Sub AfterAWriteAsTheFirstActionAZeroAboveTheFullScaleIsRefused()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Dim file As String = Path.GetTempFileName()
+            Using line As New DeviceLine
+                line.Start(Dati)
+                Clic(frm.BtnLeggi_Icf)
+                Platform.ScriviConfigurazione(file, Platform.RecordConfigurazione("IcFlow"))
+                Nuovo()
+                ' As at the program's start: no IcFlow read yet.
+                Platform.IcFlowLetto = False
+                Platform.StartIcflow = True
+                frm = Apri()
+                Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+                Clic(frm.BtnScrivi_Icf)
+                Assert.Equal(Platform.MexWrite_ok, Platform.My.MyProject.Forms.FrmPrincipale.ToolStripStatusLabel.Text)
+                frm.TxtzeroIcf.Text = "300"
+                Dim risposte As Integer = r.Risposte
+                Clic(frm.BtnScrivi_Icf)
+                Assert.Equal(risposte + 1, r.Risposte)
+                Assert.Equal(Drawing.Color.Red, frm.TxtzeroIcf.BackColor)
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AZeroValidUnderItsOwnMaximumStaysWhiteAfterAReadOrAFileWithASmallerOne()
+        Using r As New Risponditore
+            Dim frm = Apri()
+            Dim piccolo() As String = Dati.Concat({"tipo_uscita 1"}).ToArray()
+            Dim file As String = Path.GetTempFileName()
+            Using line As New DeviceLine
+                line.Start(piccolo)
+                Clic(frm.BtnLeggi_Icf)
+            End Using
+            Using line As New DeviceLine
+                line.Start(piccolo.Concat({"diametro 200", "zero 1500", "fondoscala 3000"}).ToArray())
+                Clic(frm.BtnLeggi_Icf)
+                Assert.Equal(Drawing.Color.White, frm.TxtzeroIcf.BackColor)
+                Clic(frm.BtnScrivi_Icf)
+                Assert.Equal(Platform.MexWrite_ok, Platform.My.MyProject.Forms.FrmPrincipale.ToolStripStatusLabel.Text)
+                Platform.ScriviConfigurazione(file, Platform.RecordConfigurazione("IcFlow"))
+            End Using
+            Using line As New DeviceLine
+                line.Start(piccolo)
+                Clic(frm.BtnLeggi_Icf)
+                Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+                Assert.Equal({"1500", "White"}, {frm.TxtzeroIcf.Text, frm.TxtzeroIcf.BackColor.Name})
+            End Using
+            Nuovo()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadOfARoundDuctIntoARectangularOneLeavesNoHiddenRedBase()
         Using r As New Risponditore
             Dim frm = Apri()
