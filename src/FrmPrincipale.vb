@@ -41,6 +41,8 @@ Public Class FrmPrincipale
         Newtamplate = True
         Newproject = False
         CorrezioAttiva = False
+        IcFlowLetto = False
+        StartIcflow = True
         FileConfig = ""
         SaveToolStripMenuItem.Enabled = False
         SaveAsToolStripMenuItem.Enabled = False

@@ -269,7 +269,7 @@ Public Class IcFlowTests
     End Sub
 
     <Fact>
-    Public Sub AfterAWriteAsTheFirstActionAZeroAboveTheFullScaleIsRefused()
+    Public Sub AfterNuovoAFirstWriteReadsTheDeviceFirstThenAZeroAboveTheFullScaleIsRefused()
         Using r As New Risponditore
             Dim frm = Apri()
             Dim file As String = Path.GetTempFileName()
@@ -277,12 +277,17 @@ Public Class IcFlowTests
                 line.Start(Dati)
                 Clic(frm.BtnLeggi_Icf)
                 Platform.ScriviConfigurazione(file, Platform.RecordConfigurazione("IcFlow"))
-                Nuovo()
-                ' As at the program's start: no IcFlow read yet.
-                Platform.IcFlowLetto = False
-                Platform.StartIcflow = True
-                frm = Apri()
-                Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+            End Using
+            Nuovo()
+            frm = Apri()
+            Platform.ApriConfigurazione("IcFlow", Platform.LeggiConfigurazione(file, "IcFlow"))
+            Using New DeviceLine
+                ' No device answers: the read before the write fails, and nothing is written.
+                Clic(frm.BtnScrivi_Icf)
+                Assert.Equal(Platform.MexRead_ko, Platform.My.MyProject.Forms.FrmPrincipale.ToolStripStatusLabel.Text)
+            End Using
+            Using line As New DeviceLine
+                line.Start(Dati)
                 Clic(frm.BtnScrivi_Icf)
                 Assert.Equal(Platform.MexWrite_ok, Platform.My.MyProject.Forms.FrmPrincipale.ToolStripStatusLabel.Text)
                 frm.TxtzeroIcf.Text = "300"
