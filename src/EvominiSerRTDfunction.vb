@@ -11,6 +11,7 @@ Imports System.Text
 Module EvominiSerRTDfunction
 
     Function LeggiFileRTD() As String
+        Dim scrivi As StreamWriter = Nothing
 
         Try
 
@@ -25,7 +26,7 @@ Module EvominiSerRTDfunction
             Dim leggi As StreamReader = New StreamReader(pathfilesrec)
 
             'creo lo stream di scrittura 
-            Dim scrivi As StreamWriter = New StreamWriter(pathwrite & "\" & nomefilsave)
+            scrivi = New StreamWriter(pathwrite & "\" & nomefilsave)
 
             Dim line As String = ""
             Dim LineData As String = ""
@@ -107,6 +108,7 @@ Module EvominiSerRTDfunction
                 Catch
                     leggi.Close()
                     leggi.Dispose()
+                    scrivi.Close()
                     Return "KO"
 
                 End Try
@@ -230,6 +232,7 @@ Module EvominiSerRTDfunction
 
                 Address = addpc
 
+                scrivi.Close()
                 Return "KO"
 
             End If
@@ -342,6 +345,7 @@ Module EvominiSerRTDfunction
             ' ChkbootPWR checked.
             Return "OK"
         Catch ex As Exception
+            If scrivi IsNot Nothing Then scrivi.Close()
             MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, MsgboxTitle)
             Return "KO"
         End Try
@@ -352,7 +356,7 @@ Module EvominiSerRTDfunction
     ''' <summary>
     ''' Writes the image one 256-byte block at a time. Each block sends an address frame, then the
     ''' data frame with its checksum byte, then advances 8 rows and 256 address bytes. Returns False
-    ''' when all blocks are done, and True on a timeout, on a "23" reply or on an exception.
+    ''' when all blocks are done, and True on a timeout, on any data reply other than "22" or on an exception.
     ''' </summary>
     Function ScrividatiRTD() As Boolean
 
@@ -488,8 +492,8 @@ Module EvominiSerRTDfunction
                 criptratotest = ""
                 lestringencksum = lestringencksum & Chr(entro)
                 ' The data frame is 256 payload bytes plus the checksum byte. "22" means accepted,
-                ' and "23" or a timeout aborts. Any other reply shows an error box and the loop
-                ' still goes on to the next block.
+                ' and "23" or a timeout aborts. Any other reply shows an error box and also
+                ' aborts.
                 risposta = TRASMETTIevmser(lestringencksum, 100, "Address", 80, 0, "22", "23")
 
 
@@ -499,6 +503,7 @@ Module EvominiSerRTDfunction
 
                 Else
                     MsgBox("Err. boot: " & risposta, MsgBoxStyle.Critical, MsgboxTitle)
+                    GoTo scarpa
                 End If
 
 
@@ -565,7 +570,7 @@ scarpa:
     ''' <summary>
     ''' Reads the blocks back in the same order and with the same address stride as ScrividatiRTD.
     ''' Returns True at the first block whose text differs, False when all blocks match, and also
-    ''' False from the Catch.
+    ''' True from the Catch.
     ''' </summary>
     Function LeggidatiRTD() As Boolean
         Try
@@ -647,7 +652,7 @@ scarpa:
                 ' The read-back must match, character for character, the hex text stored for the
                 ' same block index when the block was written. The last two characters of the
                 ' reply are left out of the compare. A reply shorter than 2 characters gives Mid a
-                ' negative length and ends in the Catch, which returns False.
+                ' negative length and ends in the Catch, which returns True.
                 If Not vararrayceckriga(countagen) = Mid(risposta, 1, Len(risposta) - 2) Then
                     GoTo leggoskip
                 End If
@@ -690,7 +695,7 @@ leggoskip:
             MsgBox(mexmsgerrdownsrec_ko, MsgBoxStyle.Critical, MsgboxTitle)
             ErrMb = False
             Errfunz = False
-            Return False
+            Return True
         End Try
 
     End Function
@@ -808,7 +813,7 @@ leggoskip:
                         Case 3
                             'Lettura LastRead Temperature only if thres. and basic error are off
 
-                            If Errincorso(0) = False Or Errincorso(1) = False Or Errincorso(2) = False Or Errincorso(4) = False Then
+                            If Errincorso(0) = False And Errincorso(1) = False And Errincorso(2) = False And Errincorso(4) = False Then
                                 ' The register holds signed tenths of a degree. Values above 32768
                                 ' are made negative. Example: &HFF9C = 65436 becomes -100, which
                                 ' is -10.0 °C or 14.0 °F. Exactly 32768 stays positive.
@@ -1351,10 +1356,10 @@ leggoskip:
                         Case 3
                             'valore crc32 calcolato seconda parte
                             CalLow = messaggio((i + 2)) * 256 + messaggio(i + 3)
-                            ' Hex does not pad with zeros, so each half may have fewer than 4
-                            ' digits. Example: high &H12AB and low &HCD give "12ABCD", not
-                            ' "12AB00CD".
-                            risCRC = Hex(CalHigh) & Hex(CalLow)
+                            ' Hex does not pad with zeros, so each half is padded to 4
+                            ' digits. Example: high &H12AB and low &HCD give "12AB00CD", not
+                            ' "12ABCD".
+                            risCRC = Hex(CalHigh).PadLeft(4, "0"c) & Hex(CalLow).PadLeft(4, "0"c)
                             FrmEvominiSer.TxtCrcevmserRTD.Text = risCRC
 
                     End Select
