@@ -429,8 +429,8 @@ salta:
                 End If
 
             Catch
-                ' An exception on one address does not end the search; the loop carries on with
-                ' the next address.
+                ' An exception while probing or reading ends the search and reports a
+                ' communication error.
                 PublicVar.cercaInd = False
                 ErrMb = False
                 BtnLeggi_evmser.Enabled = True
@@ -439,15 +439,17 @@ salta:
                 Imgcercaind.Visible = True
                 lblcercaadd.Visible = True
                 PublicVar.saltaComini = False
+                MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
+                GoTo stopric
             End Try
 
             CmbIndMbpc.Refresh()
 
         Next i
-        ' The search stops once the baud list index reaches 2. Below that, i2 (the index the user
-        ' started from) and z (baud passes already retried) pick the next rate. Starting from
+        ' The search stops once two other rates have been retried. Until then, i2 (the index the
+        ' user started from) and z (baud passes already retried) pick the next rate. Starting from
         ' index 0, the rates are tried in list order 0, 1, 2.
-        If Cmbbrpc.SelectedIndex < 2 Then
+        If z < 2 Then
             Select Case i2
                 Case 0
                     Me.Cmbbrpc.SelectedIndex += 1
