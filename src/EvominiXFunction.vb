@@ -393,7 +393,7 @@ Module EvominiXFunction
                 .Grb_Correrr.Text = "Correzione errore"
                 .BtnReadMin.Text = "Misura"
                 .BtnReadMax.Text = "Misura"
-                .LblCorrErr_Maxcorr.Text = {"Massima correzione permessa ± 5°C", "Massima correzione permessa ± 41°F", "Massima correzione permessa ± 278,15 K"}(Gradi)
+                .LblCorrErr_Maxcorr.Text = {"Massima correzione permessa ± 5°C", "Massima correzione permessa ± 9°F", "Massima correzione permessa ± 5 K"}(Gradi)
                 .LblCorrErr_TL.Text = "Temperatura misurata dal sensore"
                 .LblCorrErr_TH.Text = "Temperatura misurata dal sensore"
                 .LblCorrErr_TrefL.Text = "Temperatura di riferimento valore basso"
@@ -491,7 +491,7 @@ Module EvominiXFunction
                 .Grb_Correrr.Text = "Error correction"
                 .BtnReadMin.Text = "Measure"
                 .BtnReadMax.Text = "Measure"
-                .LblCorrErr_Maxcorr.Text = {"Max possible error correction is ± 5°C", "Max possible error correction is ± 41°F", "Max possible error correction is ± 278,15 K"}(Gradi)
+                .LblCorrErr_Maxcorr.Text = {"Max possible error correction is ± 5°C", "Max possible error correction is ± 9°F", "Max possible error correction is ± 5 K"}(Gradi)
                 .LblCorrErr_TL.Text = "Temperature measured by the sensor"
                 .LblCorrErr_TH.Text = "Temperature measured by the sensor"
                 .LblCorrErr_TrefL.Text = "Low reference temperature"

@@ -158,17 +158,17 @@ Partial Public Class FrmEvominiX
             If PublicVar.gradi = 0 Then
                 LblCorrErr_Maxcorr.Text = "Massima correzione permessa ± 5°C"
             ElseIf PublicVar.gradi = 1 Then
-                LblCorrErr_Maxcorr.Text = "Massima correzione permessa ± 41°F"
+                LblCorrErr_Maxcorr.Text = "Massima correzione permessa ± 9°F"
             ElseIf PublicVar.gradi = 2 Then
-                LblCorrErr_Maxcorr.Text = "Massima correzione permessa ± 278,15 K"
+                LblCorrErr_Maxcorr.Text = "Massima correzione permessa ± 5 K"
             End If
         ElseIf PublicVar.lingua = 1 Then
             If PublicVar.gradi = 0 Then
                 LblCorrErr_Maxcorr.Text = "Max possible error correction is ± 5°C"
             ElseIf PublicVar.gradi = 1 Then
-                LblCorrErr_Maxcorr.Text = "Max possible error correction is ± 41°F"
+                LblCorrErr_Maxcorr.Text = "Max possible error correction is ± 9°F"
             ElseIf PublicVar.gradi = 2 Then
-                LblCorrErr_Maxcorr.Text = "Max possible error correction is ± 278,15 K"
+                LblCorrErr_Maxcorr.Text = "Max possible error correction is ± 5 K"
             End If
         End If
         ' The unit is saved together with the converted fields, so the stored unit matches the
