@@ -311,7 +311,7 @@ Partial Public Class FrmEvominiSer
             End If
         End If
         Try
-            If CDbl(TxtHlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtHlimit_evmser.Text) Then
+            If CDbl(TxtHlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Or (TxtLlimit_evmser.Text <> "" AndAlso CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimit_evmser.Text)) Then
                 TxtHlimit_evmser.BackColor = Color.Red
                 Exit Sub
             End If
