@@ -384,8 +384,8 @@ salta:
                         ' Same three-digit version rule. Above 201 the model label shows M12TXSER
                         ' instead of TTSER.
                         If Val(Mid(Replace(PublicVar.Vswevmser, ".", ""), 1, 3)) > 201 Then
-                            PictureRH.Visible = True
-                            PictureEVOserUI.Visible = False
+                            PictureRH.Visible = PublicVar.EvmSercompatibility <> 1
+                            PictureEVOserUI.Visible = PublicVar.EvmSercompatibility = 1
 
                             lblmodello.Text = Replace(lblmodello.Text, "TTSER", "M12TXSER", 1, -1)
                             ' Lingua 0 selects the Italian text and 1 the English. Any other value

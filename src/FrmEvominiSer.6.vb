@@ -51,12 +51,12 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The text is converted to Double for this comparison, and non-numeric text throws
                 ' into the Catch. The reference must lie within the high limit plus or minus x.
                 ' For example, with Gradi 0 and a high limit of 100 the range is 90 to 110; with
-                ' Gradi 2 it is 50 to 150.
+                ' Gradi 1 it is 82 to 118.
                 If TxtCorrErr_TrefH_evmser.Text < CDbl(TxtHlimit_evmser.Text) - x Or TxtCorrErr_TrefH_evmser.Text > CDbl(TxtHlimit_evmser.Text) + x Then TxtCorrErr_TrefH_evmser.BackColor = Color.Red : Exit Sub
                 TxtCorrErr_TrefH_evmser.BackColor = Color.White
             Catch Obj As Exception
@@ -103,8 +103,8 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The value is checked against the high reference, not the limit. If that
                 ' reference is not numeric, CDbl throws and this field turns red.
                 If TxtCorrErr_TH_evmser.Text < CDbl(TxtCorrErr_TrefH_evmser.Text) - x Or TxtCorrErr_TH_evmser.Text > CDbl(TxtCorrErr_TrefH_evmser.Text) + x Then TxtCorrErr_TH_evmser.BackColor = Color.Red : Exit Sub
@@ -397,8 +397,8 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The low reference is checked against the low limit plus or minus x.
                 If TxtCorrErr_TrefL_evmser.Text < CDbl(TxtLlimit_evmser.Text) - x Or TxtCorrErr_TrefL_evmser.Text > CDbl(TxtLlimit_evmser.Text) + x Then TxtCorrErr_TrefL_evmser.BackColor = Color.Red : Exit Sub
                 TxtCorrErr_TrefL_evmser.BackColor = Color.White

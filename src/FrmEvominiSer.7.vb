@@ -65,10 +65,10 @@ Partial Public Class FrmEvominiSer
                 val = 10
             Else
                 If Gradi = 1 Then
-                    val = 283.15
+                    val = 18
                 Else
                     If Gradi = 2 Then
-                        val = 50
+                        val = 10
                     End If
                 End If
             End If
@@ -498,8 +498,8 @@ Partial Public Class FrmEvominiSer
         If senstype = 1 Then
         
             If Val(Mid(Replace(Vswevmser, ".", ""), 1, 3)) > 201 Then    'EVO-SER UI 
-                PictureRH.Visible = True
-                PictureEVOserUI.Visible = False 
+                PictureRH.Visible = EvmSercompatibility <> 1
+                PictureEVOserUI.Visible = EvmSercompatibility = 1
             Else
                 BtnCompatibility.Visible = False
                 LblComp.Visible = False
