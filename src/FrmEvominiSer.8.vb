@@ -143,12 +143,14 @@ Partial Public Class FrmEvominiSer
             End If
 
             ' The RTD block goes first, at the address the device had before this write.
-            ModbusFunction.Modbus_Write_Multiple_Registers(messaggio, CByte(Address), Sensore.StartuserData, Sensore.LenuserData, datiBasevmserRTD)
-            ' ErrMb stays set until it is cleared. It must be tested after every call and reset on
-            ' the error path.
-            If ModbusFunction.ErrMb Then GoTo ErroreScrittura
+            If Senstype >= 10 Then
+                ModbusFunction.Modbus_Write_Multiple_Registers(messaggio, CByte(Address), Sensore.StartuserData, Sensore.LenuserData, datiBasevmserRTD)
+                ' ErrMb stays set until it is cleared. It must be tested after every call and reset on
+                ' the error path.
+                If ModbusFunction.ErrMb Then GoTo ErroreScrittura
 
-            ModelloEvmserRTD = datiBasevmserRTD(0)
+                ModelloEvmserRTD = datiBasevmserRTD(0)
+            End If
             '***********************************************
             '**'' scrittura Device address
 
@@ -380,6 +382,7 @@ ErroreScrittura:
 Uscita:
         FrmPrincipale.progbarcom.Visible = False
         Me.Enabled = True
+        ModbusFunction.ErrMb = False
     End Sub
 
     Private Sub CmbFaststart_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
