@@ -19,6 +19,10 @@ Partial Public Class FrmEvominiSer
             ' 0 or 1 the texts are left alone but the flag still changes.
             If FastStart = False Then
                 Modbus_Write_Single_Coil(messaggio, Address, 7, True, "coil6_on")
+                If Errmb = True Then
+                    MsgBox("Err.mb: " & LblFaststart.Text, MsgBoxStyle.Exclamation, MsgboxTitle)
+                    Exit Sub
+                End If
                 If Lingua = 0 Then
                     BtnFastStart.Text = "Disattiva"
                     LblFaststart.Text = "Avvio veloce attivo"
@@ -29,6 +33,10 @@ Partial Public Class FrmEvominiSer
                 FastStart = True
             ElseIf FastStart = True Then
                 Modbus_Write_Single_Coil(messaggio, Address, 7, False, "coil6_off")
+                If Errmb = True Then
+                    MsgBox("Err.mb: " & LblFaststart.Text, MsgBoxStyle.Exclamation, MsgboxTitle)
+                    Exit Sub
+                End If
                 If Lingua = 0 Then
                     BtnFastStart.Text = "Attiva"
                     LblFaststart.Text = "Avvio veloce disabilitato"
@@ -39,7 +47,7 @@ Partial Public Class FrmEvominiSer
                 FastStart = False
             End If
 
-            ' This runs after either coil write. Register 1001 gets 1, then register 104 gets
+            ' This runs after either coil write succeeds. Register 1001 gets 1, then register 104 gets
             ' 1432, and each write runs only if the previous one left Errmb clear.
             Modbus_Write_Single_Register(messaggio, CByte(Address), 1001, 1, "sbloccopsw")
             If Errmb = True Then
