@@ -177,6 +177,13 @@ Partial Public Class FrmEvominiSer
                     Errfunz = False
                     Enabled = True
                     MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
+                    ErrMb = False
+                    BtnLeggi_evmser.Enabled = True
+                    BoxFunzioni.Enabled = True
+                    Imgstopind.Visible = False
+                    lblstocerca.Visible = False
+                    Imgcercaind.Visible = True
+                    lblcercaadd.Visible = True
                     Lettura = False
                 Else
                     FrmPrincipale.ToolStripStatusLabel.Text = MexRead_ok
@@ -291,7 +298,7 @@ Partial Public Class FrmEvominiSer
             ErrMb = False
         Else
             Enabled = True
-            MsgBox(Mexmsgboxconfermadefault_1ok, MsgBoxStyle.Critical, MsgboxTitle)
+            MsgBox(Mexmsgboxconfermadefault_1ok, MsgBoxStyle.Information, MsgboxTitle)
             FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ok
         End If
     End Sub
