@@ -340,6 +340,8 @@ Ripristino:
                 BtnBoot.Enabled = True
                 Exit Sub
             End Try
+        Else
+            BtnBoot.Enabled = True
         End If
         Exit Sub
 ' Fine leaves the form as Load does, so the package must be loaded again.
