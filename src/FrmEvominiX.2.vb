@@ -208,7 +208,7 @@ Partial Public Class FrmEvominiX
                     ' enabled again and the busy flags are cleared.
                     GoTo unlock
                 End If
-                If valceckSensLimit(0) > valceckSensLock(0) Or valceckSensLimit(1) < valceckSensLock(1) Then
+                If valceckSensLimit(0) > valceckSensLock(0) And valceckSensLimit(1) < valceckSensLock(1) Then
                     RedLedrangeevmX.Visible = True
                     LblRangeEvmx.Visible = True
                     LblRangeEvmx.Text = mexValmaxminout
@@ -252,7 +252,7 @@ Partial Public Class FrmEvominiX
                 If Errfunz Then
                     FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko & " - " & ErrGestionemex
                 Else
-                    If ErrGestione = True And Errfunz Then
+                    If ErrGestione = True Then
                         FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko & " - " & ErrGestionemex
                     Else
                         If ErrGestionemex = "" Then
