@@ -26,7 +26,7 @@ Partial Public Class FrmEvominiX
                     ' A value above 101 is taken as the 1000 Ω sensor, anything else as the 100 Ω
                     ' one. The nominal text is built with sepstr so it parses under the current
                     ' decimal separator.
-                    If TxtRes.Text > 101 Then
+                    If Val(TxtRes.Text) > 101 Then
                         TxtRes.Text = "1000" & sepstr & "0"
                     Else
                         TxtRes.Text = "100" & sepstr & "00"
@@ -37,9 +37,9 @@ Partial Public Class FrmEvominiX
             ' With sensor correction the read buttons stay hidden. System correction shows them.
             BtnReadMax.Visible = False
             BtnReadMin.Visible = False
-            ' If any reference field is empty, the checks stop here, so CDbl never receives an
-            ' empty string.
-            If TxtCorrErr_TrefH.Text = "" Or TxtCorrErr_TH.Text = "" Or TxtCorrErr_TrefL.Text = "" Or TxtCorrErr_TL.Text = "" Then
+            ' If any reference field is empty or either limit is not a number, the checks stop
+            ' here, so CDbl never receives an empty or incomplete string.
+            If TxtCorrErr_TrefH.Text = "" Or TxtCorrErr_TH.Text = "" Or TxtCorrErr_TrefL.Text = "" Or TxtCorrErr_TL.Text = "" Or Not IsNumeric(txtHlimit.Text) Or Not IsNumeric(txtLlimit.Text) Then
                 Exit Sub
             End If
             Dim Temp_refTH, Temp_TH, Temp_HL, Temp_LL, Temp_refTL, Temp_TL As Double
@@ -113,7 +113,7 @@ Partial Public Class FrmEvominiX
                     Exit Sub
                 ElseIf msgboxres = MsgBoxResult.Yes Then
                     CorrezioAttiva = True
-                    If TxtRes.Text > 101 Then
+                    If Val(TxtRes.Text) > 101 Then
                         TxtRes.Text = "1000" & sepstr & "0"
                     Else
                         TxtRes.Text = "100" & sepstr & "00"
@@ -123,7 +123,7 @@ Partial Public Class FrmEvominiX
             Grb_Correrr.Enabled = True
             BtnReadMax.Visible = True
             BtnReadMin.Visible = True
-            If TxtCorrErr_TrefH.Text = "" Or TxtCorrErr_TH.Text = "" Or TxtCorrErr_TrefL.Text = "" Or TxtCorrErr_TL.Text = "" Then
+            If TxtCorrErr_TrefH.Text = "" Or TxtCorrErr_TH.Text = "" Or TxtCorrErr_TrefL.Text = "" Or TxtCorrErr_TL.Text = "" Or Not IsNumeric(txtHlimit.Text) Or Not IsNumeric(txtLlimit.Text) Then
                 Exit Sub
             End If
             Dim Temp_refTH, Temp_TH, Temp_HL, Temp_LL, Temp_refTL, Temp_TL As Double
@@ -240,7 +240,7 @@ Partial Public Class FrmEvominiX
             End If
 
             ' The simulated current must lie between 4 and 20 mA, inclusive.
-            If Val(TxtSimcorrente.Text) < 4 Or Val(TxtSimcorrente.Text) > 20 Then
+            If Val(Replace(TxtSimcorrente.Text, sepstr, ".")) < 4 Or Val(Replace(TxtSimcorrente.Text, sepstr, ".")) > 20 Then
                 TxtSimcorrente.BackColor = Color.Red
                 BtnStartSim.Enabled = False
                 BtnAggsim.Visible = False
@@ -441,13 +441,13 @@ Partial Public Class FrmEvominiX
             ' -328 °F or 73.15 K, all the same temperature.
             If LoveLim < 73150 Then
                 If Gradi = 0 Then
-                    txtLlimit.Text = "-200.0"
+                    txtLlimit.Text = "-200" & sepstr & "0"
                     LoveLim = (-200 + 273.15) * 1000
                 ElseIf Gradi = 1 Then
                     txtLlimit.Text = "-328"
                     LoveLim = (-200 + 273.15) * 1000
                 ElseIf Gradi = 2 Then
-                    txtLlimit.Text = "73.15"
+                    txtLlimit.Text = "73" & sepstr & "15"
                     LoveLim = 73150
                 End If
             End If

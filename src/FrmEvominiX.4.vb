@@ -71,13 +71,13 @@ Partial Public Class FrmEvominiX
             ' rewritten to that maximum in the current unit, which raises TextChanged again.
             If highlimit > 1123150 Then
                 If Gradi = 0 Then
-                    txtHlimit.Text = "850.0"
+                    txtHlimit.Text = "850" & sepstr & "0"
                     lowlimit = 73149.99999999997
                 ElseIf Gradi = 1 Then
                     txtHlimit.Text = "1562"
                     lowlimit = 73149.99999999997
                 ElseIf Gradi = 2 Then
-                    txtHlimit.Text = "1123.15"
+                    txtHlimit.Text = "1123" & sepstr & "15"
                     lowlimit = 1123150
                 End If
             End If
