@@ -119,7 +119,7 @@ Partial Public Class FrmEvominiSer
 
     ''' <summary>
     ''' Comma and period both become the current separator, and only one separator is allowed. Other
-    ''' keys outside 44 to 57 are dropped except 8 (backspace) and 22 (Ctrl+V). A dropped key
+    ''' keys outside 44 to 57, and the slash (47), are dropped except 8 (backspace) and 22 (Ctrl+V). A dropped key
     ''' becomes Chr(0), which is not inserted.
     ''' </summary>
     Private Sub TxtRes_evmser_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRes_evmser.KeyPress
@@ -132,7 +132,7 @@ Partial Public Class FrmEvominiSer
         ' separator.
         If key = sep And InStr(TxtRes_evmser.Text, sepstr) > 0 Then key = 0
         ' Pasted text bypasses this filter, so the TextChanged handlers still check the value.
-        If key < 44 Or key > 57 Then
+        If key < 44 Or key > 57 Or key = 47 Then
             If key <> 8 Then
                 If key <> 22 Then key = 0
             End If
@@ -349,7 +349,7 @@ Partial Public Class FrmEvominiSer
         '46="."
         If key = 44 Or key = 46 Then key = sep
         If key = sep And InStr(TxtLlimit_evmser.Text, sepstr) > 0 Then key = 0
-        If key < 44 Or key > 57 Then
+        If key < 44 Or key > 57 Or key = 47 Then
             If key <> 8 Then
                 If key <> 22 Then key = 0
             End If

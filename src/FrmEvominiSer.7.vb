@@ -98,9 +98,9 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(Txt40ohm_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            ' Codes 44 to 57 cover comma, minus, period, slash and the digits. Code 8 is Backspace
+            ' Codes 44 to 57 but the slash (47) cover comma, minus, period and the digits. Code 8 is Backspace
             ' and 22 is Ctrl+V, so editing and pasting still work.
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If
@@ -127,7 +127,7 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(TxtHlimit_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If
@@ -145,7 +145,7 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(TxtCorrErr_TrefH_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If
@@ -164,7 +164,7 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(TxtCorrErr_TH_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If
@@ -182,7 +182,7 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(TxtCorrErr_TrefL_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If
@@ -200,7 +200,7 @@ Partial Public Class FrmEvominiSer
         If (iOutput = sep) And (InStr(TxtCorrErr_TL_evmser.Text, sepstr) > 0) Then
             iOutput = 0
         Else
-            If (iOutput < 44 Or iOutput > 57) Then
+            If (iOutput < 44 Or iOutput > 57 Or iOutput = 47) Then
                 If (iOutput <> 8) And (iOutput <> 22) Then
                     iOutput = 0
                 End If

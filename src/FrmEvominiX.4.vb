@@ -78,7 +78,7 @@ Partial Public Class FrmEvominiX
                     lowlimit = 73149.99999999997
                 ElseIf Gradi = 2 Then
                     txtHlimit.Text = "1123" & sepstr & "15"
-                    lowlimit = 1123150
+                    lowlimit = 73149.99999999997
                 End If
             End If
 
@@ -161,7 +161,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(TxtRes.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -178,7 +178,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(txtLlimit.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -194,7 +194,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(txtHlimit.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -210,7 +210,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(TxtSimcorrente.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -322,7 +322,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(TxtCorrErr_TrefH.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -403,7 +403,7 @@ Partial Public Class FrmEvominiX
                 TxtCorrErr_TH.BackColor = Color.Red
             Else
                 TxtCorrErr_TH.BackColor = Color.White
-                TxtCorrErr_TrefH.BackColor = Color.White
+                If Not (Irefh > Highlimit + 5000 Or Irefh < Highlimit - 5000) Then TxtCorrErr_TrefH.BackColor = Color.White
             End If
         Catch
             TxtCorrErr_TH.BackColor = Color.Red
@@ -419,7 +419,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(TxtCorrErr_TH.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If
@@ -524,7 +524,7 @@ Partial Public Class FrmEvominiX
         If tastovalido = 44 Or tastovalido = 46 Then tastovalido = sep
         If tastovalido = sep And InStr(TxtCorrErr_TrefL.Text, sepstr) > 0 Then
             tastovalido = 0
-        ElseIf (tastovalido < 44 Or tastovalido > 57) Then
+        ElseIf (tastovalido < 44 Or tastovalido > 57 Or tastovalido = 47) Then
             If tastovalido <> 8 And tastovalido <> 22 Then
                 tastovalido = 0
             End If

@@ -105,7 +105,7 @@ Partial Public Class FrmEvominiX
         ' A second separator is rejected once sepstr is already in the text.
         If ((KeyCode = sep) And (InStr(TxtRescav.Text, sepstr))) Then
             KeyCode = 0
-        ElseIf (KeyCode < 44 Or KeyCode > 57) AndAlso (KeyCode <> 8 And KeyCode <> 22) Then
+        ElseIf (KeyCode < 44 Or KeyCode > 57 Or KeyCode = 47) AndAlso (KeyCode <> 8 And KeyCode <> 22) Then
             KeyCode = 0
         End If
         ' Rejected keys are replaced with Chr(0).

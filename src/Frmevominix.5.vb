@@ -67,7 +67,7 @@ Partial Public Class FrmEvominiX
                 TxtCorrErr_TL.BackColor = Color.Red
             Else
                 TxtCorrErr_TL.BackColor = Color.White
-                TxtCorrErr_TrefL.BackColor = Color.White
+                If Not (TLREF > L + 5000 Or TLREF < L - 5000) Then TxtCorrErr_TrefL.BackColor = Color.White
             End If
         Catch
             ' Any text that CDbl cannot convert lands here and marks the box red.
@@ -83,7 +83,7 @@ Partial Public Class FrmEvominiX
         ' 57, backspace (8) and Ctrl+V (22) pass; any other key becomes Chr(0).
         If key = sep And InStr(TxtCorrErr_TL.Text, CStr(sepstr)) > 0 Then
             key = 0
-        ElseIf ((key < 44) Or (key > 57)) Then
+        ElseIf ((key < 44) Or (key > 57) Or (key = 47)) Then
             If key <> 8 And key <> 22 Then key = 0
         End If
         e.KeyChar = Chr(key)

@@ -162,7 +162,7 @@ Partial Public Class frmIcFlow
         If KeyAscii = sep And InStr(TxtBarIcf.Text, sepstr) > 0 Then
             KeyAscii = 0
         Else
-            If KeyAscii < 44 Or KeyAscii > 57 Then
+            If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
                 If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
             End If
             ' 45 ('-') lies inside the accepted 44–57 range, so it is removed here to keep the
@@ -201,7 +201,7 @@ Partial Public Class frmIcFlow
         If KeyAscii = sep And InStr(TxtKiIcf.Text, sepstr) > 0 Then
             KeyAscii = 0
         Else
-            If KeyAscii < 44 Or KeyAscii > 57 Then
+            If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
                 If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
             End If
             If KeyAscii = 45 Then KeyAscii = 0
@@ -236,7 +236,7 @@ Partial Public Class frmIcFlow
         If KeyAscii = sep And InStr(TxtguadagnoIcf.Text, sepstr) > 0 Then
             KeyAscii = 0
         Else
-            If KeyAscii < 44 Or KeyAscii > 57 Then
+            If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
                 If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
             End If
             If KeyAscii = 45 Then KeyAscii = 0
@@ -271,7 +271,7 @@ Partial Public Class frmIcFlow
         If KeyAscii = sep And InStr(TxtOffsetIcf.Text, sepstr) > 0 Then
             KeyAscii = 0
         Else
-            If KeyAscii < 44 Or KeyAscii > 57 Then
+            If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
                 If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
             End If
             If KeyAscii = 45 Then KeyAscii = 0
@@ -302,7 +302,7 @@ Partial Public Class frmIcFlow
     Private Sub TxtDiamHIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtDiamHIcf.KeyPress
         Dim KeyAscii As Short
         KeyAscii = Asc(e.KeyChar)
-        If KeyAscii < 44 Or KeyAscii > 57 Then
+        If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
             If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
         End If
         e.KeyChar = Chr(KeyAscii)
@@ -333,7 +333,7 @@ Partial Public Class frmIcFlow
         If KeyAscii = sep And InStr(TxtScabIcf.Text, sepstr) > 0 Then
             KeyAscii = 0
         Else
-            If KeyAscii < 44 Or KeyAscii > 57 Then
+            If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
                 If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
             End If
             If KeyAscii = 45 Then KeyAscii = 0
@@ -370,7 +370,7 @@ Partial Public Class frmIcFlow
     Private Sub TxtBaseIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtBaseIcf.KeyPress
         Dim KeyAscii As Short
         KeyAscii = Asc(e.KeyChar)
-        If KeyAscii < 44 Or KeyAscii > 57 Then
+        If KeyAscii < 44 Or KeyAscii > 57 Or KeyAscii = 47 Then
             If KeyAscii <> 8 And KeyAscii <> 22 Then KeyAscii = 0
         End If
         e.KeyChar = Chr(KeyAscii)
