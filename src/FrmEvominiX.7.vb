@@ -354,9 +354,9 @@ Partial Public Class FrmEvominiX
         End If
         If TxtSensorsc.Text = "" Then
             If ChkMinCCSens.Checked Then
-                TxtSensorbreak.Text = "3550"
+                TxtSensorsc.Text = "3550"
             Else
-                TxtSensorbreak.Text = "22000"
+                TxtSensorsc.Text = "22000"
             End If
         End If
 
@@ -427,7 +427,7 @@ Partial Public Class FrmEvominiX
                 Else
                     ' Answering Yes lights the red range LED with a message and sets WriteOutRange
                     ' before the write.
-                    If valceckSensLimit(0) > valceckSensLock(0) Or valceckSensLimit(1) < valceckSensLock(1) Then
+                    If valceckSensLimit(0) > valceckSensLock(0) And valceckSensLimit(1) < valceckSensLock(1) Then
                         RedLedrangeevmX.Visible = True
                         LblRangeEvmx.Visible = True
                         LblRangeEvmx.Text = mexValmaxminout

@@ -65,7 +65,7 @@ Public Class M12TXTests
     Public Sub WriteAsksForTheLockRangeAndReadsBackEqual()
         Dim frm = Apri(False)
         Using line As New DeviceLine
-            line.Start(Dati())
+            line.Start(Dati("corto 3800"))
             Rispondi(Sub() Clic(frm.BtnLeggi_evmX))
             frm.txtHlimit.Text = N("350.0")
             frm.TxtDesc.Text = "Forno 2"
@@ -77,10 +77,13 @@ Public Class M12TXTests
 
             frm.txtHlimit.Text = N("350.0")
             frm.TxtDesc.Text = "Forno 2"
+            frm.TxtSensorsc.Text = ""
             Assert.Equal(2, Rispondi(Sub() Clic(frm.BtnScrivi_evmX), DialogResult.Yes, DialogResult.Yes).Count)
             Assert.Equal(Platform.MexRead_ok, Forms.FrmPrincipale.ToolStripStatusLabel.Text)
+            Assert.Equal(Platform.mexValmaxout, frm.LblRangeEvmx.Text)
             Rispondi(Sub() Clic(frm.BtnLeggi_evmX))
             Assert.Equal({N("350.0"), "Forno 2", "4", Format(Now, "ddMMyyyy")}, {frm.txtHlimit.Text, frm.TxtDesc.Text, frm.Txtcambiconfig.Text, frm.Txtdataconfig.Text})
+            Assert.Equal({"22000", "3550"}, {frm.TxtSensorbreak.Text, frm.TxtSensorsc.Text})
         End Using
     End Sub
 
