@@ -50,7 +50,7 @@ Partial Public Class FrmEvominiX
             ' decimals and the others keep one, so 3.456 shows as "3.46" or as "3.5".
             TxtRes.Text = Format(Math.Round(CDbl(TxtRes.Text), 2), "0.00")
         Else
-            TxtRes.Text = Format(Math.Round(CDbl(TxtRes.Text), 2), "0.0")
+            TxtRes.Text = Format(Math.Round(CDbl(TxtRes.Text), 1), "0.0")
         End If
 
 
