@@ -178,7 +178,7 @@ Public Class FrmGraficoIcf
                                 ' The empty Catch silently drops rows that are too short or not
                                 ' numeric.
                                 Try
-                                    If IsNumeric(sA(2)) Then
+                                    If IsNumeric(sA(2)) AndAlso IsNumeric(sA(3)) Then
                                         If InStr(sA(2), ",") > 0 Then
                                             sA(2) = Replace(sA(2), ",", ".")
                                         End If
