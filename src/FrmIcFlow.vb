@@ -173,9 +173,9 @@ Partial Public Class frmIcFlow
         If (CmbCondottoIcf.SelectedIndex = 0) Then 'CIRCOLARE
             LblHIcf.Visible = False
             LblDiamIcf.Visible = True
-            ' With Option Strict Off, the text is converted to a number for this comparison, so
-            ' the box must hold a number. Sizes below 50 are raised to 50.
-            If TxtDiamHIcf.Text < 50 Then TxtDiamHIcf.Text = "50"
+            ' The text is read with Val for this comparison, so empty or non-numeric text counts
+            ' as 0. Sizes below 50 are raised to 50.
+            If Val(TxtDiamHIcf.Text) < 50 Then TxtDiamHIcf.Text = "50"
             ' A circular duct has no base, so the base is forced to 0, hidden and never red (a 0
             ' set while the duct was rectangular may have turned it red).
             TxtBaseIcf.Text = "0"
@@ -190,7 +190,7 @@ Partial Public Class frmIcFlow
             LblBaseIcf.Visible = True
             ' A rectangular duct uses both boxes. The base is raised to at least 50 before it is
             ' shown.
-            If TxtBaseIcf.Text < 50 Then TxtBaseIcf.Text = "50"
+            If Val(TxtBaseIcf.Text) < 50 Then TxtBaseIcf.Text = "50"
             TxtBaseIcf.Visible = True
             LblunitBaseIcf.Visible = True
         End If
