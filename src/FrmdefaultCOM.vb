@@ -243,7 +243,7 @@ Public Class FrmdefaultCOM
     ''' through the failure branch of the tick handler.
     ''' </summary>
     Private Sub BtnstopBoot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnstopBoot.Click
-        stopboot = True
+        stopboot = False
         TmrfastbootFactory.Stop()
         LedGoffboot.Visible = False
         BtnstopBoot.Visible = False
