@@ -79,10 +79,12 @@ Public Class FrmpswBoot
             ' A reply of "7313" with the RTD file selected, or "8213" with the I2C file, is
             ' reported as a model mismatch and stops the loop.
             If btnboot = "7313" And Devicefilename = "EvominiSER_RTD" Then
+                TmrBoot.Stop()
                 MsgBox(MexAggfwNo + "(EvominiSER_I2C) " + MexAggfwNo_1 + "(EvominiSER_RTD)", MsgBoxStyle.Exclamation, MsgboxTitle)
                 GoTo ErrBoot1
             End If
             If btnboot = "8213" And Devicefilename = "EvominiSER_I2C" Then
+                TmrBoot.Stop()
                 MsgBox(MexAggfwNo + " (EvominiSER_RTD) " + MexAggfwNo_1 + "(EvominiSER_I2C)", MsgBoxStyle.Exclamation, MsgboxTitle)
                 GoTo ErrBoot1
             End If
@@ -201,6 +203,7 @@ ErrBoot1:
             Address = addpc
             Me.Close()
         Catch
+            TmrBoot.Stop()
             MsgBox(MexmsgboxerrcomBoot, MsgBoxStyle.Critical, MsgboxTitle)
             ErrMb = False
             Errfunz = False
