@@ -45,9 +45,10 @@ Partial Public Class frmIcFlow
                 End Try
             ElseIf Gradi = 2 Then 'conversione da kelvin a celsius
                 Try
-                    ' Kelvin to Celsius, for example 300 K gives 26.85 °C.
-                    MinTworkicf = MinTworkicf - 273.15
-                    MaxTworkicf = MaxTworkicf - 273.15
+                    ' Kelvin to Celsius, rounded to whole degrees as the kelvin limits are, for
+                    ' example 473 K gives 199.85, stored as 200 °C.
+                    MinTworkicf = Math.Round(MinTworkicf - 273.15, 0)
+                    MaxTworkicf = Math.Round(MaxTworkicf - 273.15, 0)
                 Catch
 
                 End Try
@@ -88,9 +89,9 @@ Partial Public Class frmIcFlow
             ElseIf Gradi = 2 Then 'conversione da kelvin a farenheit
                 Try
                     ' Kelvin to Fahrenheit goes through Celsius, for example 300 K gives 26.85 *
-                    ' 1.8 + 32 = 80.33 °F.
-                    MinTworkicf = ((MinTworkicf - 273.15) * 1.8) + 32
-                    MaxTworkicf = ((MaxTworkicf - 273.15) * 1.8) + 32
+                    ' 1.8 + 32 = 80.33, stored as 80 °F.
+                    MinTworkicf = Math.Round(((MinTworkicf - 273.15) * 1.8) + 32, 0)
+                    MaxTworkicf = Math.Round(((MaxTworkicf - 273.15) * 1.8) + 32, 0)
                 Catch
 
                 End Try
@@ -151,7 +152,11 @@ Partial Public Class frmIcFlow
         End If
         ' Only TxtTlavoro is rounded to whole units; TxtTempIcf keeps its fraction. Math.Round
         ' with 0 digits rounds halves to even, so 36.5 gives 36 and 37.5 gives 38.
-        If TxtTlavoro.Text <> "" Then TxtTlavoro.Text = Math.Round(CDbl(TxtTlavoro.Text), 0)
+        Try
+            If TxtTlavoro.Text <> "" Then TxtTlavoro.Text = Math.Round(CDbl(TxtTlavoro.Text), 0)
+        Catch
+
+        End Try
         ' The unit now in use is saved, so the stored Gradi always matches the unit the values
         ' were last converted to.
         My.Settings.Gradi_Set = Gradi

@@ -201,6 +201,10 @@ Public Class IcFlowTests
             frm.Cmbunit.SelectedIndex = 0
             frm.CmbLingua.SelectedIndex = 0
             Assert.Equal({"25", "°C", "Leggi"}, {frm.TxtTlavoro.Text, frm.LblUnitTlavoro.Text, frm.LblLeggi.Text})
+            frm.Cmbunit.SelectedIndex = 2
+            frm.Cmbunit.SelectedIndex = 0
+            frm.TxtTlavoro.Text = "200"
+            Assert.Equal(Drawing.Color.White, frm.TxtTlavoro.BackColor)
             Nuovo()
         End Using
     End Sub
