@@ -27,6 +27,7 @@ Partial Public Class frmIcFlow
                     End If
 
                 Catch
+                    TxtzeroIcf.BackColor = Color.Red
                 End Try
             Else
                 Try
@@ -94,6 +95,7 @@ Partial Public Class frmIcFlow
                     End If
 
                 Catch
+                    TxtFondoIcf.BackColor = Color.Red
                 End Try
             Else
 
@@ -118,6 +120,7 @@ Partial Public Class frmIcFlow
                         End If
                     End If
                 Catch
+                    TxtFondoIcf.BackColor = Color.Red
                 End Try
             End If
         End If
@@ -141,13 +144,17 @@ Partial Public Class frmIcFlow
             ' the value is in range.
             Call CalcoliTeo()
             ' Valid range is 0.5 to 10.
-            If CDbl(TxtBarIcf.Text) < 0.5 Or
-                CDbl(TxtBarIcf.Text) > 10 Then
-                TxtBarIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtBarIcf.Text) < 0.5 Or
+                    CDbl(TxtBarIcf.Text) > 10 Then
+                    TxtBarIcf.BackColor = Color.Red
 
-            Else
-                TxtBarIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtBarIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtBarIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
     Private Sub TxtBarIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtBarIcf.KeyPress
@@ -182,13 +189,17 @@ Partial Public Class frmIcFlow
         Else
             Call CalcoliTeo()
             ' Valid range is 0 to 6.
-            If CDbl(TxtKiIcf.Text) < 0.0 Or
-            CDbl(TxtKiIcf.Text) > 6 Then
-                TxtKiIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtKiIcf.Text) < 0.0 Or
+                CDbl(TxtKiIcf.Text) > 6 Then
+                    TxtKiIcf.BackColor = Color.Red
 
-            Else
-                TxtKiIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtKiIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtKiIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
 
@@ -218,13 +229,17 @@ Partial Public Class frmIcFlow
         Else
             Call CalcoliTeo()
             ' Valid range is 0 to 0.5.
-            If CDbl(TxtguadagnoIcf.Text) < 0.0 Or
-            CDbl(TxtguadagnoIcf.Text) > 0.5 Then
-                TxtguadagnoIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtguadagnoIcf.Text) < 0.0 Or
+                CDbl(TxtguadagnoIcf.Text) > 0.5 Then
+                    TxtguadagnoIcf.BackColor = Color.Red
 
-            Else
-                TxtguadagnoIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtguadagnoIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtguadagnoIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
     Private Sub TxtguadagnoIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtguadagnoIcf.KeyPress
@@ -253,13 +268,17 @@ Partial Public Class frmIcFlow
         Else
             Call CalcoliTeo()
             ' Valid range is 0 to 1.
-            If CDbl(TxtOffsetIcf.Text) < 0.0 Or
-                  CDbl(TxtOffsetIcf.Text) > 1 Then
-                TxtOffsetIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtOffsetIcf.Text) < 0.0 Or
+                      CDbl(TxtOffsetIcf.Text) > 1 Then
+                    TxtOffsetIcf.BackColor = Color.Red
 
-            Else
-                TxtOffsetIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtOffsetIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtOffsetIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
     Private Sub TxtOffsetIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtOffsetIcf.KeyPress
@@ -289,14 +308,18 @@ Partial Public Class frmIcFlow
         Else
             Call CalcoliTeo()
             ' The "< 0" test is covered by "< 50", so the effective range is 50 to 60000.
-            If CDbl(TxtDiamHIcf.Text) < 0 Or
-            CDbl(TxtDiamHIcf.Text) > 60000 Or
-            CDbl(TxtDiamHIcf.Text) < 50 Then
-                TxtDiamHIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtDiamHIcf.Text) < 0 Or
+                CDbl(TxtDiamHIcf.Text) > 60000 Or
+                CDbl(TxtDiamHIcf.Text) < 50 Then
+                    TxtDiamHIcf.BackColor = Color.Red
 
-            Else
-                TxtDiamHIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtDiamHIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtDiamHIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
     Private Sub TxtDiamHIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtDiamHIcf.KeyPress
@@ -315,13 +338,17 @@ Partial Public Class frmIcFlow
         Else
             Call CalcoliTeo()
             ' Valid range is 0.1 to 6000.
-            If CDbl(TxtScabIcf.Text) < 0.1 Or
-            CDbl(TxtScabIcf.Text) > 6000 Then
-                TxtScabIcf.BackColor = Color.Red
+            Try
+                If CDbl(TxtScabIcf.Text) < 0.1 Or
+                CDbl(TxtScabIcf.Text) > 6000 Then
+                    TxtScabIcf.BackColor = Color.Red
 
-            Else
-                TxtScabIcf.BackColor = Color.White
-            End If
+                Else
+                    TxtScabIcf.BackColor = Color.White
+                End If
+            Catch
+                TxtScabIcf.BackColor = Color.Red
+            End Try
         End If
     End Sub
     Private Sub TxtScabIcf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtScabIcf.KeyPress
@@ -356,14 +383,18 @@ Partial Public Class frmIcFlow
             Else
                 Call CalcoliTeo()
                 ' As with the height, the effective range is 50 to 60000.
-                If CDbl(TxtBaseIcf.Text) < 0 Or
-                    CDbl(TxtBaseIcf.Text) > 60000 Or
-                    CDbl(TxtBaseIcf.Text) < 50 Then
-                    TxtBaseIcf.BackColor = Color.Red
+                Try
+                    If CDbl(TxtBaseIcf.Text) < 0 Or
+                        CDbl(TxtBaseIcf.Text) > 60000 Or
+                        CDbl(TxtBaseIcf.Text) < 50 Then
+                        TxtBaseIcf.BackColor = Color.Red
 
-                Else
-                    TxtBaseIcf.BackColor = Color.White
-                End If
+                    Else
+                        TxtBaseIcf.BackColor = Color.White
+                    End If
+                Catch
+                    TxtBaseIcf.BackColor = Color.Red
+                End Try
             End If
         End If
     End Sub
@@ -539,25 +570,25 @@ Partial Public Class frmIcFlow
     ''' revalidates and reruns CalcoliTeo.
     ''' </summary>
     Private Sub TxtguadagnoIcf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtguadagnoIcf.LostFocus
-        TxtguadagnoIcf.Text = Format(CDbl(TxtguadagnoIcf.Text), "0" & sepstr & "0000")
+        If IsNumeric(TxtguadagnoIcf.Text) Then TxtguadagnoIcf.Text = Format(CDbl(TxtguadagnoIcf.Text), "0" & sepstr & "0000")
     End Sub
 
     Private Sub TxtOffsetIcf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtOffsetIcf.LostFocus
-        TxtOffsetIcf.Text = Format(CDbl(TxtOffsetIcf.Text), "0" & sepstr & "0000")
+        If IsNumeric(TxtOffsetIcf.Text) Then TxtOffsetIcf.Text = Format(CDbl(TxtOffsetIcf.Text), "0" & sepstr & "0000")
     End Sub
 
     Private Sub TxtKiIcf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtKiIcf.LostFocus
-        TxtKiIcf.Text = Format(CDbl(TxtKiIcf.Text), "0" & sepstr & "0000")
+        If IsNumeric(TxtKiIcf.Text) Then TxtKiIcf.Text = Format(CDbl(TxtKiIcf.Text), "0" & sepstr & "0000")
     End Sub
 
     Private Sub TxtBarIcf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtBarIcf.LostFocus
         ' Three decimals, e.g. 2 becomes 2.000.
-        TxtBarIcf.Text = Format(CDbl(TxtBarIcf.Text), "0" & sepstr & "000")
+        If IsNumeric(TxtBarIcf.Text) Then TxtBarIcf.Text = Format(CDbl(TxtBarIcf.Text), "0" & sepstr & "000")
     End Sub
 
     Private Sub TxtScabIcf_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtScabIcf.LostFocus
         ' One decimal, e.g. 12.34 becomes 12.3.
-        TxtScabIcf.Text = Format(CDbl(TxtScabIcf.Text), "0" & sepstr & "0")
+        If IsNumeric(TxtScabIcf.Text) Then TxtScabIcf.Text = Format(CDbl(TxtScabIcf.Text), "0" & sepstr & "0")
     End Sub
 
     ''' <summary>

@@ -185,6 +185,9 @@ Public Class IcFlowTests
             frm.TxtDiamHIcf.Text = "40"
             frm.TxtKiIcf.Text = "2"
             Assert.Equal({Drawing.Color.Red, Drawing.Color.Red, Drawing.Color.White}, {frm.TxtBarIcf.BackColor, frm.TxtDiamHIcf.BackColor, frm.TxtKiIcf.BackColor})
+            frm.TxtBarIcf.Text = Platform.sepstr
+            frm.TxtKiIcf.Text = Platform.sepstr
+            Assert.Equal({Drawing.Color.Red, Drawing.Color.Red}, {frm.TxtBarIcf.BackColor, frm.TxtKiIcf.BackColor})
             Nuovo()
         End Using
     End Sub
