@@ -384,8 +384,8 @@ salta:
                         ' Same three-digit version rule. Above 201 the model label shows M12TXSER
                         ' instead of TTSER.
                         If Val(Mid(Replace(PublicVar.Vswevmser, ".", ""), 1, 3)) > 201 Then
-                            PictureRH.Visible = True
-                            PictureEVOserUI.Visible = False
+                            PictureRH.Visible = PublicVar.EvmSercompatibility <> 1
+                            PictureEVOserUI.Visible = PublicVar.EvmSercompatibility = 1
 
                             lblmodello.Text = Replace(lblmodello.Text, "TTSER", "M12TXSER", 1, -1)
                             ' Lingua 0 selects the Italian text and 1 the English. Any other value
@@ -429,8 +429,8 @@ salta:
                 End If
 
             Catch
-                ' An exception on one address does not end the search; the loop carries on with
-                ' the next address.
+                ' An exception while probing or reading ends the search and reports a
+                ' communication error.
                 PublicVar.cercaInd = False
                 ErrMb = False
                 BtnLeggi_evmser.Enabled = True
@@ -439,15 +439,17 @@ salta:
                 Imgcercaind.Visible = True
                 lblcercaadd.Visible = True
                 PublicVar.saltaComini = False
+                MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
+                GoTo stopric
             End Try
 
             CmbIndMbpc.Refresh()
 
         Next i
-        ' The search stops once the baud list index reaches 2. Below that, i2 (the index the user
-        ' started from) and z (baud passes already retried) pick the next rate. Starting from
+        ' The search stops once two other rates have been retried. Until then, i2 (the index the
+        ' user started from) and z (baud passes already retried) pick the next rate. Starting from
         ' index 0, the rates are tried in list order 0, 1, 2.
-        If Cmbbrpc.SelectedIndex < 2 Then
+        If z < 2 Then
             Select Case i2
                 Case 0
                     Me.Cmbbrpc.SelectedIndex += 1

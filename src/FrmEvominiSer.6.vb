@@ -51,12 +51,12 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The text is converted to Double for this comparison, and non-numeric text throws
                 ' into the Catch. The reference must lie within the high limit plus or minus x.
                 ' For example, with Gradi 0 and a high limit of 100 the range is 90 to 110; with
-                ' Gradi 2 it is 50 to 150.
+                ' Gradi 1 it is 82 to 118.
                 If TxtCorrErr_TrefH_evmser.Text < CDbl(TxtHlimit_evmser.Text) - x Or TxtCorrErr_TrefH_evmser.Text > CDbl(TxtHlimit_evmser.Text) + x Then TxtCorrErr_TrefH_evmser.BackColor = Color.Red : Exit Sub
                 TxtCorrErr_TrefH_evmser.BackColor = Color.White
             Catch Obj As Exception
@@ -103,8 +103,8 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The value is checked against the high reference, not the limit. If that
                 ' reference is not numeric, CDbl throws and this field turns red.
                 If TxtCorrErr_TH_evmser.Text < CDbl(TxtCorrErr_TrefH_evmser.Text) - x Or TxtCorrErr_TH_evmser.Text > CDbl(TxtCorrErr_TrefH_evmser.Text) + x Then TxtCorrErr_TH_evmser.BackColor = Color.Red : Exit Sub
@@ -119,7 +119,7 @@ Partial Public Class FrmEvominiSer
 
     ''' <summary>
     ''' Comma and period both become the current separator, and only one separator is allowed. Other
-    ''' keys outside 44 to 57 are dropped except 8 (backspace) and 22 (Ctrl+V). A dropped key
+    ''' keys outside 44 to 57, and the slash (47), are dropped except 8 (backspace) and 22 (Ctrl+V). A dropped key
     ''' becomes Chr(0), which is not inserted.
     ''' </summary>
     Private Sub TxtRes_evmser_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtRes_evmser.KeyPress
@@ -132,7 +132,7 @@ Partial Public Class FrmEvominiSer
         ' separator.
         If key = sep And InStr(TxtRes_evmser.Text, sepstr) > 0 Then key = 0
         ' Pasted text bypasses this filter, so the TextChanged handlers still check the value.
-        If key < 44 Or key > 57 Then
+        If key < 44 Or key > 57 Or key = 47 Then
             If key <> 8 Then
                 If key <> 22 Then key = 0
             End If
@@ -311,7 +311,7 @@ Partial Public Class FrmEvominiSer
             End If
         End If
         Try
-            If CDbl(TxtHlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtHlimit_evmser.Text) Then
+            If CDbl(TxtHlimit_evmser.Text) > CDbl(TxtHlimitlock_evmser.Text) Or CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimitlock_evmser.Text) Or (TxtLlimit_evmser.Text <> "" AndAlso CDbl(TxtHlimit_evmser.Text) < CDbl(TxtLlimit_evmser.Text)) Then
                 TxtHlimit_evmser.BackColor = Color.Red
                 Exit Sub
             End If
@@ -349,7 +349,7 @@ Partial Public Class FrmEvominiSer
         '46="."
         If key = 44 Or key = 46 Then key = sep
         If key = sep And InStr(TxtLlimit_evmser.Text, sepstr) > 0 Then key = 0
-        If key < 44 Or key > 57 Then
+        If key < 44 Or key > 57 Or key = 47 Then
             If key <> 8 Then
                 If key <> 22 Then key = 0
             End If
@@ -397,8 +397,8 @@ Partial Public Class FrmEvominiSer
                     End If
                 End If
                 If Gradi = 0 Then x = 10
-                If Gradi = 1 Then x = 283.15
-                If Gradi = 2 Then x = 50
+                If Gradi = 1 Then x = 18
+                If Gradi = 2 Then x = 10
                 ' The low reference is checked against the low limit plus or minus x.
                 If TxtCorrErr_TrefL_evmser.Text < CDbl(TxtLlimit_evmser.Text) - x Or TxtCorrErr_TrefL_evmser.Text > CDbl(TxtLlimit_evmser.Text) + x Then TxtCorrErr_TrefL_evmser.BackColor = Color.Red : Exit Sub
                 TxtCorrErr_TrefL_evmser.BackColor = Color.White

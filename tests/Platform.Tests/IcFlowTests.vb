@@ -185,6 +185,9 @@ Public Class IcFlowTests
             frm.TxtDiamHIcf.Text = "40"
             frm.TxtKiIcf.Text = "2"
             Assert.Equal({Drawing.Color.Red, Drawing.Color.Red, Drawing.Color.White}, {frm.TxtBarIcf.BackColor, frm.TxtDiamHIcf.BackColor, frm.TxtKiIcf.BackColor})
+            frm.TxtBarIcf.Text = Platform.sepstr
+            frm.TxtKiIcf.Text = Platform.sepstr
+            Assert.Equal({Drawing.Color.Red, Drawing.Color.Red}, {frm.TxtBarIcf.BackColor, frm.TxtKiIcf.BackColor})
             Nuovo()
         End Using
     End Sub
@@ -201,6 +204,10 @@ Public Class IcFlowTests
             frm.Cmbunit.SelectedIndex = 0
             frm.CmbLingua.SelectedIndex = 0
             Assert.Equal({"25", "°C", "Leggi"}, {frm.TxtTlavoro.Text, frm.LblUnitTlavoro.Text, frm.LblLeggi.Text})
+            frm.Cmbunit.SelectedIndex = 2
+            frm.Cmbunit.SelectedIndex = 0
+            frm.TxtTlavoro.Text = "200"
+            Assert.Equal(Drawing.Color.White, frm.TxtTlavoro.BackColor)
             Nuovo()
         End Using
     End Sub
