@@ -1,4 +1,0 @@
-Partial Class FrmEvominiSer
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class FrmEvominiX
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmIcFlow
-    Inherits System.Windows.Forms.Form
-
-End Class
