@@ -79,7 +79,7 @@ Public Class FrmEvominiSerBoot
                 ' The four-byte frame 0,0,0,34 announces the CRC32 value. Only a reply of "25"
                 ' lets the value frame follow; any other reply aborts through Ripristino without
                 ' restarting the device.
-                rit = CStr(EvominiSerFunction.TRASMETTIevmser(Chr(0) & Chr(0) & Chr(0) & Chr(34), 50, "CRC32 cmd", 100, 0, "25", "0"))
+                rit = EvominiSerFunction.TRASMETTIevmser(Chr(0) & Chr(0) & Chr(0) & Chr(34), 50, "CRC32 cmd", 100, 0, "25", "0")
                 If rit <> "25" Then
                     MsgBox(PublicVar.mexmsgerrdownsrec_ko & " - CRC32 cmd", MsgBoxStyle.Critical, PublicVar.MsgboxTitle)
                     GoTo Ripristino
@@ -88,11 +88,11 @@ Public Class FrmEvominiSerBoot
                 ' crc32readfile holds eight hex digits, sent as four raw bytes with the first pair
                 ' first; for example "1A2B3C4D" goes out as 0x1A, 0x2B, 0x3C, 0x4D. A shorter
                 ' string makes the conversion throw, and the Catch below closes the form.
-                rit = CStr(EvominiSerFunction.TRASMETTIevmser(
+                rit = EvominiSerFunction.TRASMETTIevmser(
                                       Chr(Convert.ToInt32(Mid(PublicVar.crc32readfile, 1, 2), 16)) +
                                       Chr(Convert.ToInt32(Mid(PublicVar.crc32readfile, 3, 2), 16)) +
                                       Chr(Convert.ToInt32(Mid(PublicVar.crc32readfile, 5, 2), 16)) +
-                                      Chr(Convert.ToInt32(Mid(PublicVar.crc32readfile, 7, 2), 16)), 50, "CRC32 val", 0, 0, "0", "0"))
+                                      Chr(Convert.ToInt32(Mid(PublicVar.crc32readfile, 7, 2), 16)), 50, "CRC32 val", 0, 0, "0", "0")
 
                 ComFunction.Delaymilsec(500)
             End If
@@ -101,7 +101,7 @@ Public Class FrmEvominiSerBoot
             ' The frame 0,0,0,33 restarts the device, and its reply is not checked. From here the
             ' device runs its application again, so the port goes back to 9600 8N1 before any
             ' application settings are reapplied.
-            rit = CStr(EvominiSerFunction.TRASMETTIevmser(Chr(0) & Chr(0) & Chr(0) & Chr(33), 50, "Restart", 0, 0, "0", "0"))
+            rit = EvominiSerFunction.TRASMETTIevmser(Chr(0) & Chr(0) & Chr(0) & Chr(33), 50, "Restart", 0, 0, "0", "0")
             PublicVar.Spcom.BaudRate = "9600"
             PublicVar.Spcom.Parity = IO.Ports.Parity.None
             PublicVar.Spcom.StopBits = IO.Ports.StopBits.One
@@ -117,7 +117,7 @@ Public Class FrmEvominiSerBoot
 
                     'resetta app alle impostazioni di default
                     If PublicVar.Vswevmser <> PublicVar.strVfwEVP Then
-                        rit = CStr(EvominiSerFunction.TRASMETTIevmser(Chr(29) & "DFLT", 50, "Default", 0, 0, "0", "0"))
+                        rit = EvominiSerFunction.TRASMETTIevmser(Chr(29) & "DFLT", 50, "Default", 0, 0, "0", "0")
 
                         FrmEvominiSer.Cmbbrevmser.SelectedIndex = 0
                         FrmEvominiSer.Cmbparitambevmser.SelectedIndex = 0
@@ -304,11 +304,11 @@ Ripristino:
                     ComFunction.Delaymilsec(3200)
                     ' BaudRatecmd is "0", "1" or "2" for 9600, 19200 or 38400, as set in Load.
                     ' Only "Timeout" counts as failure, whatever else comes back.
-                    rit = CStr(EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0"))
+                    rit = EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0")
                 Else
                     ' lettura dati dalla risposta canale COM1
 
-                    rit = CStr(EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0"))
+                    rit = EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0")
 
                 End If
 
@@ -322,7 +322,7 @@ Ripristino:
 
                 End If
                 ' BootVers is in tenths, so 23 shows as "2.3".
-                lblVboot.Text = "V.boot: " + CStr(Format(Math.Round(PublicVar.BootVers / 10, 1), "0.0"))
+                lblVboot.Text = "V.boot: " + Format(Math.Round(PublicVar.BootVers / 10, 1), "0.0")
 
                 rit = ""
                 MsgBox(PublicVar.Mexmsgbooton, MsgBoxStyle.Information, PublicVar.MsgboxTitle)
@@ -903,7 +903,7 @@ load_error:
         End If
 
         ' This shows the BootVers value held before the boot command is sent.
-        lblVboot.Text = "V.boot: " + CStr(Format(Math.Round(PublicVar.BootVers / 10, 1), "0.0"))
+        lblVboot.Text = "V.boot: " + Format(Math.Round(PublicVar.BootVers / 10, 1), "0.0")
         If PublicVar.Devicefilename = "EvominiSER_RTD" Then
             PublicVar.Spcom.BaudRate = "38400"
         Else
@@ -922,7 +922,7 @@ load_error:
         Else
 
             ' lettura dati dalla risposta canale COM1
-            rit = CStr(EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0"))
+            rit = EvominiSerFunction.TRASMETTIevmser("@S" & PublicVar.BaudRatecmd & vbCr, 200, "BOOT", 0, 0, "13", "0")
 
             ' The package is checked against DeviceTypeboot after the boot command. "0" needs the
             ' I2C package and "10" needs the RTD package.
@@ -946,7 +946,7 @@ load_error:
                     Else
 
                         ' This format gives two decimals, so 23 shows as "2.30".
-                        lblVboot.Text = "V.boot: " + CStr(Format(Math.Round(PublicVar.BootVers / 10, 1), "0.00"))
+                        lblVboot.Text = "V.boot: " + Format(Math.Round(PublicVar.BootVers / 10, 1), "0.00")
 
                         BtnAvvia.Visible = True
                         BtnbootPWR.Visible = False

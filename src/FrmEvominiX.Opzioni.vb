@@ -13,13 +13,13 @@ Partial Public Class FrmEvominiX
             If TxtCorrErr_TL.Text = "" Or TxtCorrErr_TL.Text = "-" Or TxtCorrErr_TrefL.Text = "-" Then
                 TxtCorrErr_TL.BackColor = Color.Red
                 Exit Sub
-            ElseIf Len(TxtCorrErr_TL.Text) = 1 And Mid(TxtCorrErr_TL.Text, 1, 1) = (CStr(sepstr)) Then
+            ElseIf Len(TxtCorrErr_TL.Text) = 1 And Mid(TxtCorrErr_TL.Text, 1, 1) = sepstr Then
                 TxtCorrErr_TL.Text = ""
                 Exit Sub
             ElseIf txtLlimit.Text = "" Or txtHlimit.Text = "" Then
                 Exit Sub
             End If
-            Dim cArr() As String = Split(TxtCorrErr_TL.Text, CStr(sepstr))
+            Dim cArr() As String = Split(TxtCorrErr_TL.Text, sepstr)
 
             ' More than two decimals drops the last character and moves the caret to the end.
             ' Setting Text raises this handler again with the shortened text.
@@ -81,7 +81,7 @@ Partial Public Class FrmEvominiX
         If key = 44 Or key = 46 Then key = sep
         ' Comma and dot both become the separator, and a second separator is refused. Keys 44 to
         ' 57, backspace (8) and Ctrl+V (22) pass; any other key becomes Chr(0).
-        If key = sep And InStr(TxtCorrErr_TL.Text, CStr(sepstr)) > 0 Then
+        If key = sep And InStr(TxtCorrErr_TL.Text, sepstr) > 0 Then
             key = 0
         ElseIf ((key < 44) Or (key > 57) Or (key = 47)) Then
             If key <> 8 And key <> 22 Then key = 0
