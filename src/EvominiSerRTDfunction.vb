@@ -1663,7 +1663,7 @@ leggoskip:
         Dim outrw As Double ' valore letto nel registro
         Dim i As Integer
         'Errori di sistema ( 1 registro ) + TL TH (2 registri)
-        ModbusFunction.Modbus_Read_Input_Register(messaggio, add, 1, 2, "lettura valori online errori sistema")
+        ModbusFunction.Modbus_Read_Input_Register(messaggio, add, Sensore.StartAddProcessdata, 2, "lettura valori online errori sistema")
         OutErMb = ModbusFunction.GestioneErMb(4)
         Try
 

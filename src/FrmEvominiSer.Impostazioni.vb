@@ -299,7 +299,7 @@ Partial Public Class FrmEvominiSer
             PublicVar.Spcom.StopBits = CInt(PublicVar.stopbitpc)
 
 
-            ModbusFunction.Modbus_Write_Multiple_Registers(PublicVar.messaggio, CByte(PublicVar.Address), 61, 3, NomeEvm)
+            ModbusFunction.Modbus_Write_Multiple_Registers(PublicVar.messaggio, CByte(PublicVar.Address), PublicVar.Sensore.StartAddDevicedata, 3, NomeEvm)
 
 
             If ErrMb Then

@@ -327,7 +327,7 @@ ErroreScrittura:
             Dim k As Integer = 0
             ' The loop body runs exactly once.
             Do
-                ModbusFunction.Modbus_Write_Single_Register(messaggio, Address, 151, 1, "Compatibilità ON")
+                ModbusFunction.Modbus_Write_Single_Register(messaggio, Address, AddEvmSercompatibility, 1, "Compatibilità ON")
                 If ModbusFunction.ErrMb Then
                     MsgBox(MexErrcompatibility & ": 151_1", 16, MsgboxTitle)
                     FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
@@ -356,7 +356,7 @@ ErroreScrittura:
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
-            ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), 151, 0, "Compatibilità OFF")
+            ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), AddEvmSercompatibility, 0, "Compatibilità OFF")
             If ModbusFunction.ErrMb Then
                 MsgBox(MexErrcompatibilityOFF & ": 151_0", 16, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
