@@ -6,17 +6,17 @@ Partial Public Class FrmEvominiSer
         ' the only invalid-input marker tested here.
         If Not RBtn_Nocorr_evmser.Checked Then
             If (TxtCorrErr_TrefH_evmser.BackColor = Color.Red) Or (TxtCorrErr_TrefL_evmser.BackColor = Color.Red) Or (TxtCorrErr_TH_evmser.BackColor = Color.Red) Or (TxtCorrErr_TL_evmser.BackColor = Color.Red) Then
-                MsgBox(MexevmRTDcorrErr, 48, MsgboxTitle)
+                MsgBox(MexevmRTDcorrErr, MsgBoxStyle.Exclamation, MsgboxTitle)
                 Exit Sub
             End If
         End If
         If (TxtHlimit_evmser.BackColor = Color.Red Or TxtLlimit_evmser.BackColor = Color.Red) Then
-            MsgBox(MexevmRTDrange, 48, MsgboxTitle)
+            MsgBox(MexevmRTDrange, MsgBoxStyle.Exclamation, MsgboxTitle)
 
         ElseIf TxtRes_evmser.BackColor = Color.Red Then
-            MsgBox(MexevmRTDcorrErr, 48, MsgboxTitle)
+            MsgBox(MexevmRTDcorrErr, MsgBoxStyle.Exclamation, MsgboxTitle)
         ElseIf TxtnomeevmXser.Text = "" Then
-            MsgBox(MexmsgboxNomeevmser, 16, MsgboxTitle)
+            MsgBox(MexmsgboxNomeevmser, MsgBoxStyle.Critical, MsgboxTitle)
         Else
 
             Dim tipo As UShort
@@ -26,7 +26,7 @@ Partial Public Class FrmEvominiSer
 
             '  DISABILITA SE TIPO SBAGLIATO 
             If (tipo = 1 Or tipo = 2) Then
-                MsgBox(Mexmsgboxerrcom, 16, MsgboxTitle)
+                MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
                 Exit Sub
             End If
             If (tipo = 3) Then
@@ -34,8 +34,8 @@ Partial Public Class FrmEvominiSer
                 Exit Sub
             End If
 
-            ' Style 4 is Yes/No. Only an explicit No cancels the write.
-            Dim risposta As Microsoft.VisualBasic.MsgBoxResult = MsgBox(Mexmsgboxconfermawrite, 4, MsgboxTitle)
+            ' Only an explicit No cancels the write.
+            Dim risposta As Microsoft.VisualBasic.MsgBoxResult = MsgBox(Mexmsgboxconfermawrite, MsgBoxStyle.YesNo, MsgboxTitle)
             If risposta = vbNo Then Exit Sub
 
 
@@ -215,7 +215,7 @@ Partial Public Class FrmEvominiSer
             ' else is written.
             ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), 104, 1423, "Comparameterpsw")
             If ModbusFunction.ErrMb Then
-                MsgBox(Mexmsgboxerrcom, 16, MsgboxTitle)
+                MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
                 ModbusFunction.ErrMb = False
                 GoTo ErroreScrittura
             End If
@@ -260,7 +260,7 @@ Partial Public Class FrmEvominiSer
             If ModbusFunction.ErrMb Then GoTo ErroreScrittura
 
             FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ok
-            MsgBox(MexWrite_ok, 64, MsgboxTitle)
+            MsgBox(MexWrite_ok, MsgBoxStyle.Information, MsgboxTitle)
             FrmPrincipale.progbarcom.Visible = False
             Me.Enabled = True
             ' The status line shows the new port settings. Data bits are always shown as 8.
@@ -271,7 +271,7 @@ Partial Public Class FrmEvominiSer
 ' flagged as failed.
 ErroreScrittura:
             FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
-            MsgBox(Mexmsgboxerrcom, 16, MsgboxTitle)
+            MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
             FrmPrincipale.progbarcom.Visible = False
             Me.Enabled = True
             ModbusFunction.ErrMb = False
@@ -320,7 +320,7 @@ ErroreScrittura:
             FrmPrincipale.progbarcom.Visible = True
             ModbusFunction.Modbus_Write_Single_Register(messaggio, Address, 1001, &H80, "Sblocco")
             If ModbusFunction.ErrMb Then
-                MsgBox(MexErrcompatibility & ": 1001_128", 16, MsgboxTitle)
+                MsgBox(MexErrcompatibility & ": 1001_128", MsgBoxStyle.Critical, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
@@ -329,7 +329,7 @@ ErroreScrittura:
             Do
                 ModbusFunction.Modbus_Write_Single_Register(messaggio, Address, AddEvmSercompatibility, 1, "Compatibilità ON")
                 If ModbusFunction.ErrMb Then
-                    MsgBox(MexErrcompatibility & ": 151_1", 16, MsgboxTitle)
+                    MsgBox(MexErrcompatibility & ": 151_1", MsgBoxStyle.Critical, MsgboxTitle)
                     FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                     GoTo Uscita
                 End If
@@ -338,7 +338,7 @@ ErroreScrittura:
 
             ModbusFunction.Modbus_Write_Single_Register(messaggio, Address, 1001, &H81, "Salvataggio")
             If ModbusFunction.ErrMb Then
-                MsgBox(MexErrcompatibility & ": 1001_129", 16, MsgboxTitle)
+                MsgBox(MexErrcompatibility & ": 1001_129", MsgBoxStyle.Critical, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
@@ -352,19 +352,19 @@ ErroreScrittura:
             ' 128 is the same value as &H80 used in the other branch.
             ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), 1001, 128, "Sblocco")
             If ModbusFunction.ErrMb Then
-                MsgBox(MexErrcompatibilityOFF & ": 1001_128", 16, MsgboxTitle)
+                MsgBox(MexErrcompatibilityOFF & ": 1001_128", MsgBoxStyle.Critical, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
             ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), AddEvmSercompatibility, 0, "Compatibilità OFF")
             If ModbusFunction.ErrMb Then
-                MsgBox(MexErrcompatibilityOFF & ": 151_0", 16, MsgboxTitle)
+                MsgBox(MexErrcompatibilityOFF & ": 151_0", MsgBoxStyle.Critical, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
             ModbusFunction.Modbus_Write_Single_Register(messaggio, CByte(Address), 1001, &H81, "Salvataggio")
             If ModbusFunction.ErrMb Then
-                MsgBox(MexErrcompatibilityOFF & ": 1001_129", 16, MsgboxTitle)
+                MsgBox(MexErrcompatibilityOFF & ": 1001_129", MsgBoxStyle.Critical, MsgboxTitle)
                 FrmPrincipale.ToolStripStatusLabel.Text = MexWrite_ko
                 GoTo Uscita
             End If
