@@ -28,13 +28,13 @@ Partial Public Class FrmEvominiSer
             ' Until both limits are filled there is nothing to check against, so the field keeps
             ' its current colour.
             If TxtLlimit_evmser.Text = "" Or TxtHlimit_evmser.Text = "" Then Exit Sub
-            Dim comboVAlues() As String
+            Dim numdec() As String
             Dim x As Double
             Try
-                comboVAlues = Split(TxtCorrErr_TrefH_evmser.Text, sepstr)
-                If comboVAlues.Length > 1 Then
+                numdec = Split(TxtCorrErr_TrefH_evmser.Text, sepstr)
+                If numdec.Length > 1 Then
                     If Gradi = 0 Or Gradi = 1 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             ' The last character is dropped once there are more than two decimals.
                             ' Assigning Text raises TextChanged again, so the shortened value is
                             ' checked on that pass. SelectionStart puts the caret back at the end.
@@ -43,7 +43,7 @@ Partial Public Class FrmEvominiSer
                             Exit Sub
                         End If
                     ElseIf Gradi = 2 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             TxtCorrErr_TrefH_evmser.Text = Mid(TxtCorrErr_TrefH_evmser.Text, 1, Len(TxtCorrErr_TrefH_evmser.Text) - 1)
                             TxtCorrErr_TrefH_evmser.SelectionStart = TxtCorrErr_TrefH_evmser.Text.Length
                             Exit Sub
@@ -83,19 +83,19 @@ Partial Public Class FrmEvominiSer
                 Exit Sub
             End If
             If TxtLlimit_evmser.Text = "" Or TxtHlimit_evmser.Text = "" Then Exit Sub
-            Dim comboVAlues() As String
+            Dim numdec() As String
             Dim x As Double
             Try
-                comboVAlues = Split(TxtCorrErr_TH_evmser.Text, sepstr)
-                If comboVAlues.Length > 1 Then
+                numdec = Split(TxtCorrErr_TH_evmser.Text, sepstr)
+                If numdec.Length > 1 Then
                     If Gradi = 0 Or Gradi = 1 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             TxtCorrErr_TH_evmser.Text = Mid(TxtCorrErr_TH_evmser.Text, 1, Len(TxtCorrErr_TH_evmser.Text) - 1)
                             TxtCorrErr_TH_evmser.SelectionStart = TxtCorrErr_TH_evmser.Text.Length
                             Exit Sub
                         End If
                     ElseIf Gradi = 2 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             TxtCorrErr_TH_evmser.Text = Mid(TxtCorrErr_TH_evmser.Text, 1, Len(TxtCorrErr_TH_evmser.Text) - 1)
                             TxtCorrErr_TH_evmser.SelectionStart = TxtCorrErr_TH_evmser.Text.Length
                             Exit Sub
@@ -156,18 +156,18 @@ Partial Public Class FrmEvominiSer
             TxtLlimit_evmser.BackColor = Color.Red
             Exit Sub
         End If
-        Dim comboVAlues() As String
-        comboVAlues = Split(TxtLlimit_evmser.Text, sepstr)
-        If comboVAlues.Length > 1 Then
+        Dim numdec() As String
+        numdec = Split(TxtLlimit_evmser.Text, sepstr)
+        If numdec.Length > 1 Then
             If Gradi = 0 Or Gradi = 1 Then
                 ' The limits allow one decimal when Gradi is 0 or 1 and two when Gradi is 2.
-                If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 1 Then
+                If numdec(1) <> "" And Len(numdec(1)) > 1 Then
                     TxtLlimit_evmser.Text = Mid(TxtLlimit_evmser.Text, 1, Len(TxtLlimit_evmser.Text) - 1)
                     TxtLlimit_evmser.SelectionStart = TxtLlimit_evmser.Text.Length
                     Exit Sub
                 End If
             ElseIf Gradi = 2 Then
-                If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                     TxtLlimit_evmser.Text = Mid(TxtLlimit_evmser.Text, 1, Len(TxtLlimit_evmser.Text) - 1)
                     TxtLlimit_evmser.SelectionStart = TxtLlimit_evmser.Text.Length
                     Exit Sub
@@ -293,17 +293,17 @@ Partial Public Class FrmEvominiSer
             TxtHlimit_evmser.BackColor = Color.Red
             Exit Sub
         End If
-        Dim comboVAlues() As String
-        comboVAlues = Split(TxtHlimit_evmser.Text, sepstr)
-        If comboVAlues.Length > 1 Then
+        Dim numdec() As String
+        numdec = Split(TxtHlimit_evmser.Text, sepstr)
+        If numdec.Length > 1 Then
             If Gradi = 0 Or Gradi = 1 Then
-                If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 1 Then
+                If numdec(1) <> "" And Len(numdec(1)) > 1 Then
                     TxtHlimit_evmser.Text = Mid(TxtHlimit_evmser.Text, 1, Len(TxtHlimit_evmser.Text) - 1)
                     TxtHlimit_evmser.SelectionStart = TxtHlimit_evmser.Text.Length
                     Exit Sub
                 End If
             ElseIf Gradi = 2 Then
-                If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                     TxtHlimit_evmser.Text = Mid(TxtHlimit_evmser.Text, 1, Len(TxtHlimit_evmser.Text) - 1)
                     TxtHlimit_evmser.SelectionStart = TxtHlimit_evmser.Text.Length
                     Exit Sub
@@ -377,19 +377,19 @@ Partial Public Class FrmEvominiSer
             End If
             If TxtCorrErr_TrefL_evmser.Text = "" Then Exit Sub
             If TxtLlimit_evmser.Text = "" Or TxtHlimit_evmser.Text = "" Then Exit Sub
-            Dim comboVAlues() As String
+            Dim numdec() As String
             Dim x As Double
             Try
-                comboVAlues = Split(TxtCorrErr_TrefL_evmser.Text, sepstr)
-                If comboVAlues.Length > 1 Then
+                numdec = Split(TxtCorrErr_TrefL_evmser.Text, sepstr)
+                If numdec.Length > 1 Then
                     If Gradi = 0 Or Gradi = 1 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             TxtCorrErr_TrefL_evmser.Text = Mid(TxtCorrErr_TrefL_evmser.Text, 1, Len(TxtCorrErr_TrefL_evmser.Text) - 1)
                             TxtCorrErr_TrefL_evmser.SelectionStart = TxtCorrErr_TrefL_evmser.Text.Length
                             Exit Sub
                         End If
                     ElseIf Gradi = 2 Then
-                        If comboVAlues(1) <> "" And Len(comboVAlues(1)) > 2 Then
+                        If numdec(1) <> "" And Len(numdec(1)) > 2 Then
                             TxtCorrErr_TrefL_evmser.Text = Mid(TxtCorrErr_TrefL_evmser.Text, 1, Len(TxtCorrErr_TrefL_evmser.Text) - 1)
                             TxtCorrErr_TrefL_evmser.SelectionStart = TxtCorrErr_TrefL_evmser.Text.Length
                             Exit Sub
