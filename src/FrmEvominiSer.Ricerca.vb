@@ -430,15 +430,8 @@ salta:
 
             Catch
                 ' An exception while probing or reading ends the search and reports a
-                ' communication error.
-                PublicVar.cercaInd = False
+                ' communication error; stopric puts the search flag, buttons and icons back.
                 ErrMb = False
-                BtnLeggi_evmser.Enabled = True
-                Imgstopind.Visible = False
-                lblstocerca.Visible = False
-                Imgcercaind.Visible = True
-                lblcercaadd.Visible = True
-                PublicVar.saltaComini = False
                 MsgBox(Mexmsgboxerrcom, MsgBoxStyle.Critical, MsgboxTitle)
                 GoTo stopric
             End Try
